@@ -445,7 +445,7 @@ Module modFrmCtrl
 
                             ' A line containing "---" ends the header; remaining columns are
                             ' padded so the row still has 16 cells.
-                            If InStr(strTemp, "---", CompareMethod.Binary) > 0 Then
+                            If InStr(strTemp, "---", Microsoft.VisualBasic.CompareMethod.Binary) > 0 Then
                                 Do While intRowCount < 15                       'repeat if logfile is not complete
                                     strLogData(intRowCount) = "- - - -"         'à- - - - - gives the view 
                                     intRowCount += 1
@@ -455,7 +455,7 @@ Module modFrmCtrl
                             ' Keeps the text after the first ";". Example: "Charge-Nr;4711" has
                             ' length 14 and ";" at 10, so Right(…, 4) gives "4711". A line without
                             ' ";" is kept whole.
-                            intPosColon = Len(strTemp) - InStr(strTemp, ";", CompareMethod.Binary) 'Get position of ";"
+                            intPosColon = Len(strTemp) - InStr(strTemp, ";", Microsoft.VisualBasic.CompareMethod.Binary) 'Get position of ";"
                             strLogData(intRowCount) = Microsoft.VisualBasic.Right(strTemp, intPosColon)
                             intRowCount += 1
                         Loop
@@ -595,7 +595,7 @@ Module modFrmCtrl
                             ' points.
                             Do While logDataSet.Peek >= 0                   'Datei-Umgehung start
                                 logDataSetString = logDataSet.ReadLine()        'erste nicht benötigten Lines einlesen
-                                If InStr(logDataSetString, "---", CompareMethod.Binary) > 0 Then 'Wenn Trenner erreicht, continue
+                                If InStr(logDataSetString, "---", Microsoft.VisualBasic.CompareMethod.Binary) > 0 Then 'Wenn Trenner erreicht, continue
                                     logDataSet.ReadLine()                           'Readline1: Column Symbol added
                                     Exit Do
                                 End If                                          'if Trennanfänge Data-Set
