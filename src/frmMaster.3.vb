@@ -3,7 +3,7 @@ Imports System.Threading
 Partial Public Class frmMaster
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmMaster_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmMaster_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         boolStart = False
         boolBreak = True
         ' States 1 and 2 are a running test. Forcing them to 3 lets measureMode wind down each
@@ -16,7 +16,7 @@ Partial Public Class frmMaster
         End If
     End Sub
 
-    Private Sub frmMaster_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmMaster_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Dim n As Integer
         boolCheckPath = True
         initFormLoad()
@@ -49,8 +49,8 @@ Partial Public Class frmMaster
 
         ' A failed interface check is retried once.
         If Not checkInterface() Then checkInterface()
-        ' Show and Refresh run first because the polling loop below keeps Load from returning, and
-        ' the form would otherwise stay unpainted.
+        ' Show and Refresh run first because the polling loop below keeps this handler from
+        ' returning, and the form would otherwise stay unpainted.
         Me.Show()
         Me.Refresh()
         If bolCh1 Or bolCh2 Then
@@ -64,8 +64,8 @@ Partial Public Class frmMaster
             Me.BringToFront()
         End If
         boolBreak = False
-        ' The whole polling loop runs inside Load, so Load returns only after FormClosing sets
-        ' boolBreak. Each pass refreshes the motor, heating and both channels' measurement states.
+        ' The whole polling loop runs inside this handler (wired to Shown, so that the window is
+        ' mapped first), which returns only after FormClosing sets boolBreak. Each pass refreshes the motor, heating and both channels' measurement states.
         Do Until boolBreak = True
             motorState()
             heatingStateMeasure()

@@ -29,6 +29,7 @@ Module Program
     Public Const FullIni As String =
 "[General]
 Channel=1
+Interface=/dev/ttyUSB1
 HideEnviroment=False
 [Tab-Settings]
 Language=1
@@ -44,6 +45,7 @@ Calibrate-Idle-Force=5
 Calibrate-Idle-Temp=21
 Calibrate-Gel-Force=30
 Calibrate-Gel-Temp=60
+Sensor-Correction-Force=0
 Product-Name=Cal Resin
 With-Product-Temp=True
 With-Heating=True
@@ -60,3 +62,42 @@ Heating-Temp=85.5
 "
 
 End Module
+
+''' <summary>
+''' The other end of a pty pair that socat links as a serial port: the device stand-in, or any
+''' other peer command. Mono's SerialPort reaches it through the ioctl shim (LD_PRELOAD) and the
+''' launcher's DataReceived pump, which the first peer starts in this process.
+''' </summary>
+Public Class Peer
+    Implements IDisposable
+
+    Private Shared bolPump As Boolean
+    Private ReadOnly proc As Process
+
+    Public Sub New(ByVal strLink As String, ByVal strPeer As String)
+        If Not bolPump Then
+            Launcher.StartPump(GetType(frmMaster).Assembly)
+            bolPump = True
+        End If
+        proc = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & strLink & " """ & strPeer & """") With {.UseShellExecute = False})
+        For i As Integer = 1 To 100
+            If IO.File.Exists(strLink) Then Return
+            Threading.Thread.Sleep(50)
+        Next
+        Throw New InvalidOperationException("socat made no " & strLink)
+    End Sub
+
+    ''' <summary>The device stand-in with its clock run intSpeed times faster.</summary>
+    Public Shared Function Device(ByVal strLink As String, ByVal intSpeed As Integer) As Peer
+        Dim strExe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DeviceStandIn.exe")
+        Return New Peer(strLink, "EXEC:mono " & strExe & " --speed " & intSpeed)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        closeInterface()
+        ' SIGTERM lets socat remove its link.
+        Process.Start("kill", proc.Id.ToString()).WaitForExit()
+        proc.WaitForExit(5000)
+    End Sub
+
+End Class
