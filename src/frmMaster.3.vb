@@ -184,8 +184,10 @@ Partial Public Class frmMaster
     End Sub
 
     Private Sub BtnCh1StopTest_Click(sender As Object, e As System.EventArgs) Handles BtnCh1StopTest.Click
-        ' State 3 makes the next measureMode(1) in the polling loop finish channel 1.
-        intMeasureStateCh1 = 3
+        ' State 3 makes the next measureMode(1) in the polling loop finish a running channel 1
+        ' (states 1 and 2). Before the first sample (state 0) the cancel flag alone ends the start,
+        ' and no file is written.
+        If (intMeasureStateCh1 > 0 And intMeasureStateCh1 < 3) Then intMeasureStateCh1 = 3
         bolAbbrechenCh1 = True
         boolStart = False
         strMeasureStateCh1 = "OFF"

@@ -26,6 +26,60 @@ Module Program
         Return WindowsApplication_GARDARIA.My.MyProject.Forms.frmMaster
     End Function
 
+    Public Const DevicePort As String = "/dev/ttyUSB1"
+
+    ''' <summary>
+    ''' The Shown handler's start-up parts without its polling loop: the form read from the ini, the
+    ''' channel fields and charts, and the interface check on the device stand-in's port.
+    ''' </summary>
+    Public Function StartedMaster(ByVal strIni As String) As frmMaster
+        Dim frm As frmMaster = NewMaster(strIni)
+        initFormLoad()
+        initForm(1)
+        initForm(2)
+        initChart(frm.ChartCh1)
+        initChart(frm.ChartCh2)
+        initChart(frm.ChartLogForce)
+        intMeasureIntervall = frm.TxtParaInterval.Text
+        strPortName = DevicePort
+        Assert.True(checkInterface())
+        Return frm
+    End Function
+
+    ''' <summary>
+    ''' Starts the main form as the program does, with its Shown handler's start-up and polling
+    ''' loop on the device stand-in's port, runs actPerson from that loop as a person would once it
+    ''' polls, and then closes the window.
+    ''' </summary>
+    Public Function ShowMaster(ByVal strIni As String, ByVal actPerson As Action(Of frmMaster)) As frmMaster
+        ' The search begins at the port that the ini saves; make sure the stand-in answers there
+        ' first, so that it never goes on to the machine's own lines.
+        strPortName = DevicePort
+        Assert.NotEqual(65535L, getSV(1))
+        closeInterface()
+        strPortName = ""
+
+        Dim frm As frmMaster = NewMaster(strIni)
+        boolBreak = True
+        Using New WhenThen(Function() Not boolBreak, Sub()
+                                                         actPerson(frm)
+                                                         frm.Close()
+                                                     End Sub)
+            frm.Show()
+        End Using
+        Return frm
+    End Function
+
+    ''' <summary>The rows of the one log file in the data folder whose name ends so.</summary>
+    Public Function LogLines(ByVal strSuffix As String) As String()
+        Return IO.File.ReadAllLines(IO.Directory.GetFiles(DataDir, "*" & strSuffix).Single())
+    End Function
+
+    ''' <summary>Raises a control's Click as a person's click does, shown or not.</summary>
+    Public Sub Click(ByVal ctl As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, New Object() {EventArgs.Empty})
+    End Sub
+
     Public Const FullIni As String =
 "[General]
 Channel=1
@@ -98,6 +152,60 @@ Public Class Peer
         ' SIGTERM lets socat remove its link.
         Process.Start("kill", proc.Id.ToString()).WaitForExit()
         proc.WaitForExit(5000)
+    End Sub
+
+End Class
+
+''' <summary>
+''' Answers the message boxes that open while it lives as a person would: it keeps each text and
+''' clicks the named button.
+''' </summary>
+Public Class MessageBoxes
+    Implements IDisposable
+
+    Public ReadOnly Texts As New List(Of String)
+    Private ReadOnly strButton As String
+    Private WithEvents tmrLook As New Timer With {.Interval = 100, .Enabled = True}
+
+    Public Sub New(Optional ByVal strButton As String = "OK")
+        Me.strButton = strButton
+    End Sub
+
+    Private Sub tmrLook_Tick(sender As Object, e As EventArgs) Handles tmrLook.Tick
+        For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If frmOpen.GetType().Name <> "MessageBoxForm" Then Continue For
+            Texts.Add(CStr(frmOpen.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(frmOpen)))
+            frmOpen.Controls.OfType(Of Button)().First(Function(b) b.Text = strButton).PerformClick()
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        tmrLook.Dispose()
+    End Sub
+
+End Class
+
+''' <summary>Runs an action from the form's own message loop once a condition holds.</summary>
+Public Class WhenThen
+    Implements IDisposable
+
+    Private WithEvents tmrLook As New Timer With {.Interval = 100, .Enabled = True}
+    Private ReadOnly funcWhen As Func(Of Boolean)
+    Private ReadOnly actThen As Action
+
+    Public Sub New(ByVal funcWhen As Func(Of Boolean), ByVal actThen As Action)
+        Me.funcWhen = funcWhen
+        Me.actThen = actThen
+    End Sub
+
+    Private Sub tmrLook_Tick(sender As Object, e As EventArgs) Handles tmrLook.Tick
+        If Not funcWhen() Then Return
+        tmrLook.Stop()
+        actThen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        tmrLook.Dispose()
     End Sub
 
 End Class

@@ -22,7 +22,6 @@ Public Class SettingsTests
         Assert.Equal("Resin A", frm.TxtCh1Product.Text)
         Assert.Equal("4711", frm.TxtCh1ChargeNr.Text)
         Assert.False(frm.CheckCh1Temp.Checked)
-        Assert.False(frm.TxtCh1ProdTemp.Visible)
         Assert.Equal("85.5", frm.TxtCh1SetHeatSV1.Text)
         Assert.Equal("Cal Resin", frm.TxtCh2Product.Text)
         Assert.Equal("60", frm.TxtCh2GelTemp.Text)

@@ -1,7 +1,6 @@
 Public Class StartupTests
     Implements IDisposable
 
-    Const DevicePort As String = "/dev/ttyUSB1"
     Const OtherPort As String = "/dev/ttyUSB2"
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -12,24 +11,8 @@ Public Class StartupTests
     <Fact>
     Public Sub StartUpFindsBothControllersOnTheSavedPort()
         Using Peer.Device(DevicePort, 20)
-            ' The search begins at the port that FullIni saves; make sure the stand-in answers there
-            ' first, so that it never goes on to the machine's own lines.
-            strPortName = DevicePort
-            Assert.NotEqual(65535L, getSV(1))
-            closeInterface()
-            strPortName = ""
-
-            Dim frm As frmMaster = NewMaster(FullIni)
-            ' A person closes the window once the start-up has reached the polling loop.
-            boolBreak = True
-            Dim tmrClose As New Timer With {.Interval = 300}
-            AddHandler tmrClose.Tick, Sub()
-                                          If boolBreak Then Return
-                                          tmrClose.Stop()
-                                          frm.Close()
-                                      End Sub
-            tmrClose.Start()
-            frm.Show()
+            Dim frm As frmMaster = ShowMaster(FullIni, Sub(f)
+                                                       End Sub)
 
             Assert.Equal(DevicePort & ": Ch1=OK  Ch2=OK  ", frm.TxtParaInterfaceState.Text)
             Assert.True(bolCh1)
@@ -45,7 +28,8 @@ Public Class StartupTests
             initFormLoad()
             frm.ComboCOM.Items.Add(OtherPort)
             frm.ComboCOM.SelectedItem = OtherPort
-            frm.BtnParaCheckInterface.PerformClick()
+            frm.TxtParaInterfaceState.Text = ""
+            Click(frm.BtnParaCheckInterface)
 
             Assert.Equal("No Connection / Offline", frm.TxtParaInterfaceState.Text)
             Assert.False(bolCh1)
