@@ -42,4 +42,5 @@ if [ -z "$(grep '^MeasurementDataDir=' "$out/ValdeNia.ini" | cut -d= -f2-)" ]; t
 fi
 
 cd "$out"
-MONO_IOMAP=all LD_PRELOAD=$root/stubs/bin/ptyioctl.so mono Launcher.exe
+MONO_IOMAP=all LD_PRELOAD=$root/stubs/bin/ptyioctl.so mono Launcher.exe & pids+=($!)
+wait "${pids[-1]}"
