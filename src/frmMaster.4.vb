@@ -110,7 +110,10 @@ Partial Public Class frmMaster
 
     Private Sub BtnCh2StopTest_Click_1(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCh2StopTest.Click
         ' ----------------- STOPP der Messung ------------------
-        intMeasureStateCh2 = 3
+        ' State 3 makes the next measureMode(2) finish a running calibration (states 1 and 2), also
+        ' while the gel phase waits for its button; a finished or unstarted one keeps its state.
+        If (intMeasureStateCh2 > 0 And intMeasureStateCh2 < 3) Then intMeasureStateCh2 = 3
+        boolCalibrateWaite = False
         ' The cancel flag is set here without the OK/Cancel prompt.
         bolAbbrechenCh2 = True
         boolStart = False

@@ -177,7 +177,7 @@ Public Class Channel1Tests
     End Sub
 
     <Fact>
-    Public Sub WithProductTempAndWithHeatingShowAndHideTheirFields()
+    Public Sub WithProductTempAndWithHeatingShowAndHideTheirFieldsOnBothChannels()
         Dim bolSeen As New List(Of Boolean)
         Using Peer.Device(DevicePort, 20)
             ShowMaster(Ch1Ini("3", "2"), Sub(frm)
@@ -186,9 +186,14 @@ Public Class Channel1Tests
                                              frm.CheckCh1Temp.Checked = False
                                              frm.CheckCh1Heat.Checked = False
                                              bolSeen.AddRange({frm.TxtCh1ProdTemp.Visible, frm.TxtCh1Tmax.Visible, frm.TxtCh1StateHeat.Visible, frm.BtnCh1SetHeatSV1.Visible})
+                                             frm.TabControl.SelectedTab = frm.TabPage4
+                                             bolSeen.AddRange({frm.TxtCh2IdleTemp.Visible, frm.TxtCh2Tmax.Visible, frm.TxtCh2StateHeat.Visible, frm.BtnCh2SetHeatSV1.Visible})
+                                             frm.CheckCh2Temp.Checked = False
+                                             frm.CheckCh2Heat.Checked = False
+                                             bolSeen.AddRange({frm.TxtCh2IdleTemp.Visible, frm.TxtCh2Tmax.Visible, frm.TxtCh2StateHeat.Visible, frm.BtnCh2SetHeatSV1.Visible})
                                          End Sub)
         End Using
-        Assert.Equal({True, True, True, True, False, False, False, False}, bolSeen)
+        Assert.Equal({True, True, True, True, False, False, False, False, True, True, True, True, False, False, False, False}, bolSeen)
     End Sub
 
 End Class
