@@ -165,7 +165,7 @@ Public Class Channel1Tests
             heatingStateMeasure()
             Assert.Equal("To hot", frm.TxtCh1StateHeat.Text)
 
-            Using answers As New MessageBoxes()
+            Using answers As New Dialogs()
                 For Each strValue As String In {"0", "300", "abc"}
                     frm.TxtCh1SetHeatSV1.Text = strValue
                     Click(frm.BtnCh1SetHeatSV1)

@@ -97,7 +97,7 @@ Public Class Channel2Tests
             frm.TxtCh2SetHeatSV1.Text = "90"
             Click(frm.BtnCh2SetHeatSV1)
             Assert.Equal(900L, getSV(1))
-            Using answers As New MessageBoxes()
+            Using answers As New Dialogs()
                 frm.TxtCh2SetHeatSV1.Text = "0"
                 Click(frm.BtnCh2SetHeatSV1)
                 Assert.Equal({"please enter a value on a scale of 1.0 to 250.0"}, answers.Texts)

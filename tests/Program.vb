@@ -51,7 +51,7 @@ Module Program
     ''' loop on the device stand-in's port, runs actPerson from that loop as a person would once it
     ''' polls, and then closes the window.
     ''' </summary>
-    Public Function ShowMaster(ByVal strIni As String, ByVal actPerson As Action(Of frmMaster)) As frmMaster
+    Public Function ShowMaster(ByVal strIni As String, ByVal actPerson As Action(Of frmMaster), Optional ByVal strFolder As String = Nothing) As frmMaster
         ' The search begins at the port that the ini saves; make sure the stand-in answers there
         ' first, so that it never goes on to the machine's own lines.
         strPortName = DevicePort
@@ -60,10 +60,12 @@ Module Program
         strPortName = ""
 
         Dim frm As frmMaster = NewMaster(strIni)
+        ' The folder that a person would pick in the folder dialog.
+        If strFolder IsNot Nothing Then frm.FolderBrowserDialog1.SelectedPath = strFolder
         boolBreak = True
         Using New WhenThen(Function() Not boolBreak, Sub()
                                                          actPerson(frm)
-                                                         frm.Close()
+                                                         If Not frm.IsDisposed Then frm.Close()
                                                      End Sub)
             frm.Show()
         End Using
@@ -75,9 +77,13 @@ Module Program
         Return IO.File.ReadAllLines(IO.Directory.GetFiles(DataDir, "*" & strSuffix).Single())
     End Function
 
-    ''' <summary>Raises a control's Click as a person's click does, shown or not.</summary>
+    ''' <summary>Raises a control's event (OnClick, OnLeave, ...) as a person does, shown or not.</summary>
+    Public Sub Raise(ByVal ctl As Control, ByVal strOn As String)
+        ctl.GetType().GetMethod(strOn, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public, Nothing, {GetType(EventArgs)}, Nothing).Invoke(ctl, New Object() {EventArgs.Empty})
+    End Sub
+
     Public Sub Click(ByVal ctl As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, New Object() {EventArgs.Empty})
+        Raise(ctl, "OnClick")
     End Sub
 
     Public Const FullIni As String =
@@ -157,10 +163,10 @@ Public Class Peer
 End Class
 
 ''' <summary>
-''' Answers the message boxes that open while it lives as a person would: it keeps each text and
-''' clicks the named button.
+''' Answers the message boxes and dialogs that open while it lives as a person would: it keeps each
+''' text (a message box's message, else the dialog's title) and clicks the named button.
 ''' </summary>
-Public Class MessageBoxes
+Public Class Dialogs
     Implements IDisposable
 
     Public ReadOnly Texts As New List(Of String)
@@ -173,8 +179,14 @@ Public Class MessageBoxes
 
     Private Sub tmrLook_Tick(sender As Object, e As EventArgs) Handles tmrLook.Tick
         For Each frmOpen As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If frmOpen.GetType().Name <> "MessageBoxForm" Then Continue For
-            Texts.Add(CStr(frmOpen.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(frmOpen)))
+            Dim field As Reflection.FieldInfo = frmOpen.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            If field IsNot Nothing Then
+                Texts.Add(CStr(field.GetValue(frmOpen)))
+            ElseIf frmOpen.GetType().Name = "DialogForm" Then
+                Texts.Add(frmOpen.Text)
+            Else
+                Continue For
+            End If
             frmOpen.Controls.OfType(Of Button)().First(Function(b) b.Text = strButton).PerformClick()
         Next
     End Sub

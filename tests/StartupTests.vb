@@ -11,13 +11,15 @@ Public Class StartupTests
     <Fact>
     Public Sub StartUpFindsBothControllersOnTheSavedPort()
         Using Peer.Device(DevicePort, 20)
-            Dim frm As frmMaster = ShowMaster(FullIni, Sub(f)
-                                                       End Sub)
+            Dim bolDevelopment As Boolean
+            Dim frm As frmMaster = ShowMaster(FullIni, Sub(f) bolDevelopment = f.TabControl.TabPages.Contains(f.TabPage8))
 
             Assert.Equal(DevicePort & ": Ch1=OK  Ch2=OK  ", frm.TxtParaInterfaceState.Text)
             Assert.True(bolCh1)
             Assert.True(bolCh2)
             Assert.Equal(DevicePort, clsAppIni.WertLesen("General", "Interface", "", 1024))
+            ' HideEnviroment=False keeps the development tab.
+            Assert.True(bolDevelopment)
         End Using
     End Sub
 
