@@ -9,8 +9,8 @@ cd "$(dirname "$0")/.."
 root=$PWD
 PORT=${PORT:-/dev/ttyUSB0}
 out=$root/stubs/Launcher/bin/Debug/net48
-dotnet build stubs/Launcher -v q -nologo >/dev/null
-dotnet build stubs/Device -v q -nologo >/dev/null
+dotnet build stubs/Launcher -v q -nologo
+dotnet build stubs/Device -v q -nologo
 mkdir -p stubs/bin
 gcc -shared -fPIC -O2 -o stubs/bin/ptyioctl.so stubs/ptyioctl.c -ldl
 if [ -e "$PORT" ] && [ ! -L "$PORT" ]; then echo "$PORT is a real device here; set PORT to a free name" >&2; exit 1; fi

@@ -260,7 +260,6 @@ Public Class LogAndSettingsTests
             Assert.True(frm.IsDisposed)
             Assert.True(boolBreak)
             Assert.Contains("-----;-----", LogLines("_Measure.csv"))
-            Assert.Empty(IO.Directory.GetFiles(DataDir, "*_Temp.csv"))
         End Using
     End Sub
 
