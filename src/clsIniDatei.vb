@@ -25,11 +25,11 @@ Public Class clsIniDatei
     ''' </summary>
     Public Sub WertSchreiben(ByVal strSection As String, ByVal strKey As String, ByVal strWert As String)
         Dim lstLines As New List(Of String)(Zeilen())
-        Dim i As Integer = KeyZeile(lstLines.ToArray(), strSection, strKey)
+        Dim i As Integer = KeyZeile(lstLines, strSection, strKey)
         If i >= 0 Then
             lstLines(i) = strKey & "=" & strWert
         Else
-            i = SectionZeile(lstLines.ToArray(), strSection)
+            i = SectionZeile(lstLines, strSection)
             If i < 0 Then
                 lstLines.Add("[" & strSection & "]")
                 lstLines.Add(strKey & "=" & strWert)
@@ -52,17 +52,17 @@ Public Class clsIniDatei
         Return IO.File.ReadAllLines(Pfad)
     End Function
 
-    Private Function SectionZeile(ByVal strLines As String(), ByVal strSection As String) As Integer
-        For i As Integer = 0 To strLines.Length - 1
+    Private Function SectionZeile(ByVal strLines As IList(Of String), ByVal strSection As String) As Integer
+        For i As Integer = 0 To strLines.Count - 1
             If String.Equals(Trim(strLines(i)), "[" & strSection & "]", StringComparison.OrdinalIgnoreCase) Then Return i
         Next
         Return -1
     End Function
 
-    Private Function KeyZeile(ByVal strLines As String(), ByVal strSection As String, ByVal strKey As String) As Integer
+    Private Function KeyZeile(ByVal strLines As IList(Of String), ByVal strSection As String, ByVal strKey As String) As Integer
         Dim i As Integer = SectionZeile(strLines, strSection)
         If i < 0 Then Return -1
-        For i = i + 1 To strLines.Length - 1
+        For i = i + 1 To strLines.Count - 1
             Dim strLine As String = Trim(strLines(i))
             If strLine.StartsWith("[") Then Exit For
             If strLine.Contains("=") AndAlso String.Equals(Trim(strLine.Substring(0, strLine.IndexOf("="c))), strKey, StringComparison.OrdinalIgnoreCase) Then Return i
