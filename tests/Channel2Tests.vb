@@ -6,6 +6,14 @@ Public Class Channel2Tests
         CleanUp()
     End Sub
 
+    ''' <summary>The motor is off, the buttons are back at the idle step and channel 1 is free.</summary>
+    Private Shared Sub AssertBackAtTheIdleStep(ByVal frm As frmMaster)
+        Assert.Equal("OFF", getControlOut(2))
+        Assert.True(frm.BtnCh2StartIdle.Enabled)
+        Assert.False(frm.BtnCh2StartGel.Enabled)
+        Assert.True(frm.GrpCh1.Enabled)
+    End Sub
+
     Private Shared ReadOnly Ch2Ini As String = FullIni.Replace("Measurement-Interval=5", "Measurement-Interval=1")
 
     <Fact>
@@ -48,10 +56,7 @@ Public Class Channel2Tests
             Assert.Contains("Gel-Force;" & strGelForce, strLines)
             Assert.Single(strLines, Function(l) l.EndsWith(";Gel-Pt.;"))
             Assert.DoesNotContain(strLines, Function(l) l.Contains("canceled"))
-            Assert.Equal("OFF", getControlOut(2))
-            Assert.True(frm.BtnCh2StartIdle.Enabled)
-            Assert.False(frm.BtnCh2StartGel.Enabled)
-            Assert.True(frm.GrpCh1.Enabled)
+            AssertBackAtTheIdleStep(frm)
         End Using
     End Sub
 
@@ -69,10 +74,7 @@ Public Class Channel2Tests
             Assert.Equal("canceled", frm.TxtCh2StateMeasure.Text)
             Assert.Contains("-----;-----", LogLines("_Calibrate.csv"))
             Assert.Empty(IO.Directory.GetFiles(DataDir, "*_Temp.csv"))
-            Assert.Equal("OFF", getControlOut(2))
-            Assert.True(frm.BtnCh2StartIdle.Enabled)
-            Assert.False(frm.BtnCh2StartGel.Enabled)
-            Assert.True(frm.GrpCh1.Enabled)
+            AssertBackAtTheIdleStep(frm)
         End Using
     End Sub
 
