@@ -1207,8 +1207,8 @@ Module modMeasureLogic
 
     End Sub
     ''' <summary>
-    ''' Updates the heater status for both channels from controller 1 and keeps heatingIstCh1 in
-    ''' degrees for logging.
+    ''' Updates the heater status for both channels from controller 1 and keeps heatingIstCh1 and
+    ''' heatingIstCh2 in degrees for logging.
     ''' </summary>
     Public Sub heatingStateMeasure()
         Dim intIstHeatCh1, intSollHeatCh1, intDifHeatCh1, tolTemp As Integer
@@ -1273,6 +1273,7 @@ Module modMeasureLogic
             ' Without heating this 0 passes the "< 401" filters, so log rows are still written.
             heatingIstCh1 = 0
         End If
+        heatingIstCh2 = heatingIstCh1
     End Sub
 
 

@@ -56,6 +56,9 @@ Public Class Channel2Tests
             Assert.Contains("Gel-Force;" & strGelForce, strLines)
             Assert.Single(strLines, Function(l) l.EndsWith(";Gel-Pt.;"))
             Assert.DoesNotContain(strLines, Function(l) l.Contains("canceled"))
+            ' Each data row carries the heater temperature that controller 1 reports.
+            Dim strHeat As String = CStr(getPV1(1) / 10)
+            Assert.All(strLines.Where(Function(l) l Like "##:##:##;*"), Sub(l) Assert.Equal(strHeat, l.Split(";"c)(3)))
             AssertBackAtTheIdleStep(frm)
         End Using
     End Sub
