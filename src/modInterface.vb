@@ -35,7 +35,7 @@ Module modInterface
     Public bolCh2 As Boolean = False
 
     'Speicher damit empfangene Informaiton an die aktuelle Anfrage rückgeliefert werden kann
-    Public ReceiveBuffer As Byte()     'Speicher zur Zwischenspeicherung des empfangenen Wertes
+    Public ReceiveBuffer As Byte() = {} 'Speicher zur Zwischenspeicherung des empfangenen Wertes
     ''' <summary>
     ''' Set on the DataReceived thread, polled by sendCommand and cleared before each send.
     ''' </summary>
@@ -156,8 +156,8 @@ Module modInterface
 
     ''' <summary>
     ''' Fills ComboCOM. Entry 0 is "automatically", then comes the saved port if one is stored, then
-    ''' each port name after an attempt to open and close it. intSelectedCOM counts over all port
-    ''' names, starting at 1.
+    ''' each port name that could be opened and closed. The entry of the port that matches the
+    ''' saved one is selected.
     ''' </summary>
     Public Sub checkPorts()
 
@@ -180,7 +180,7 @@ Module modInterface
 
                 frmMaster.ComboCOM.Items.Add(strPortName)
 
-                If strTmp = strPortName Then intSelectedCOM = j
+                If strTmp = strPortName Then intSelectedCOM = frmMaster.ComboCOM.Items.Count - 1
             Catch ex As Exception
             End Try
 
@@ -347,6 +347,7 @@ Module modInterface
 
                 Catch ex As Exception
                     frmMaster.TxtParaInterfaceState.Text = strPortName & ": Error at open Connection"
+                    closeInterface()
                 End Try
                 'included at the first sensor found here - next line is beginning of next port
                 If bolPortFound Then
@@ -506,13 +507,13 @@ Module modInterface
 
             Catch ex As Exception
                 MsgBox(ex.Message.ToString)
-                ' The exception is not rethrown and the port stays closed. The next Write then
-                ' throws InvalidOperationException, which the Try blocks in checkPorts and
-                ' checkInterface catch.
+                ' The port stays closed and the exception goes on to the caller, so checkPorts
+                ' does not list the port and the Try blocks in checkInterface catch it.
                 boolStart = False
                 frmMaster.BtnParaCheckInterface.Enabled = True
                 frmMaster.BtnParaCheckInterface.Visible = True
                 frmMaster.ComboCOM.Enabled = True
+                Throw
             End Try
         Else
 
@@ -583,9 +584,9 @@ Module modInterface
         For intCounterSends = 1 To intNumberOfSendAttempts Step 2
             intCounterWaitSleep = 0
             'Empfangspuffer leeren
-            ReDim ReceiveBuffer(0)
-            ' The buffer was just cut to one byte and the flag is cleared, so a reply from an
-            ' earlier attempt is not checked again.
+            ReDim ReceiveBuffer(-1)
+            ' The buffer was just emptied and the flag is cleared, so a reply from an earlier
+            ' attempt is not checked again.
             boolReceived = False         'zuruecksetzen des warten auf DateReceived
 
             'Puffer löschen
@@ -615,11 +616,13 @@ Module modInterface
             BytArrCRCNew = calcCRC(ReceiveBuffer, ReceiveBuffer.Length)
 
             'Vergleich mit CRC des Verify Bytes
-            If BytArrCRCNew(0) = 0 And BytArrCRCNew(1) = 0 Then
+            If BytArrCRCNew(0) = 0 And BytArrCRCNew(1) = 0 AndAlso ReceiveBuffer(0) = slaveAdr AndAlso ReceiveBuffer(1) = fCode Then
                 'Senderichtiger Wert
                 sendCommand = True
                 ' Reached only when the CRC over the whole reply, its own two CRC bytes included,
-                ' came out 0,0, which holds for an intact Modbus frame. The value is the two bytes
+                ' came out 0,0, which holds for an intact Modbus frame, and the frame comes from
+                ' slaveAdr with the function code sent; an exception reply carries fCode + &H80
+                ' and counts as no reply. The value is the two bytes
                 ' in front of the CRC. A one-register read reply has 7 bytes (address, 3, byte
                 ' count, hi, lo, CRC, CRC), so indexes 3 and 4 are used. A write echo has 8 bytes,
                 ' so indexes 4 and 5 hold the echoed value.
@@ -661,12 +664,12 @@ Module modInterface
                 'Einlesen der Zeichen und Zurückschreiben in den MasterControlUnit
                 Dim intCount As Integer
                 intCount = mSP1.BytesToRead     'Ermitteln wieviele Zeichen im Buffer stehen
-                ' Each event replaces ReceiveBuffer with only the bytes waiting at that moment. A
-                ' reply that arrives over two events reaches the check in parts, and the attempt
-                ' is repeated. With no bytes waiting the array is empty; calcCRC then returns
-                ' FF,FF and the check fails.
-                ReDim ReceiveBuffer(intCount - 1) 'Redim Empfangsbuffer
-                mSP1.Read(ReceiveBuffer, 0, intCount)
+                ' Each event appends the bytes waiting at that moment to ReceiveBuffer, which
+                ' sendCommand empties before each send, so a reply that arrives over two events
+                ' within one wait is checked whole.
+                Dim intOld As Integer = ReceiveBuffer.Length
+                ReDim Preserve ReceiveBuffer(intOld + intCount - 1) 'Redim Empfangsbuffer
+                mSP1.Read(ReceiveBuffer, intOld, intCount)
                 boolReceived = True  'Empfang freigegeben
 
             Case IO.Ports.SerialData.Eof    'UART communication done
@@ -756,9 +759,10 @@ Module modInterface
 
     ''' <summary>
     ''' Computes a new correction for channel 2 as current correction minus the reading plus
-    ''' dblForceOffSet. Readings above 64000 are taken as negative 16-bit values. Always returns
-    ''' True. The echoed value, or 65535 when no echo came, is what goes into the ini file and the
-    ''' text box.
+    ''' dblForceOffSet. Readings above 64000 are taken as negative 16-bit values. Returns False,
+    ''' and writes nothing, when the current correction could not be read (32768); otherwise True.
+    ''' The echoed value, or 65535 when no echo came, is what goes into the ini file and the text
+    ''' box.
     ''' </summary>
     Public Function calibSensForce(ByVal lngForceValue As Long) As Boolean
 
@@ -771,15 +775,18 @@ Module modInterface
         Dim lngSensCorr2Value As Long = getSensCorr1(2)
         Dim intBuffer As Integer
         Dim intSetOffSet As Integer
+        If lngSensCorr2Value = &H8000 Then Return False
 
         If lngForceValue > 64000 Then
             'negativ setzen 
 
             lngMinForce = 0 - (65536 - lngForceValue)
             ' Example: reading 65436 is -100, so with correction 50 and offset 10 the new value is
-            ' 50 + 100 + 10 = 160. A fractional offset is rounded when stored in intBuffer.
+            ' 50 + 100 + 10 = 160. A fractional offset is rounded when stored in intBuffer. A
+            ' negative correction wraps as 16 bits: 65530 (-6) gives 65640 - 65536 = 104.
             intBuffer = lngSensCorr2Value - lngMinForce + dblForceOffSet 'Force verschiebung verkleinern
             intSetOffSet = intBuffer
+            If intBuffer > 65535 Then intBuffer = intBuffer - 65536
 
         ElseIf lngForceValue = lngSensCorr2Value Then
             ' A reading equal to the current correction sets the correction to the offset alone,

@@ -115,12 +115,19 @@ Public Class Channel2Tests
     Public Sub CalibSensForceSetsTheCorrectionThatTheCodeComputes()
         Using Peer.Device(DevicePort, 20)
             Dim frm As frmMaster = StartedMaster(Ch2Ini)
-            For Each c As Long() In {New Long() {65436, 160}, New Long() {50, 10}, New Long() {200, 65396}}
-                setSensCorr1(2, 50)
-                calibSensForce(c(0))
-                Assert.Equal(c(1), getSensCorr1(2))
-                Assert.Equal(CStr(c(1)), clsAppIni.WertLesen("Tab-Calibrate", "Sensor-Correction-Force", "", 1024))
+            ' Stored correction, reading, new correction; 65530 is -6.
+            For Each c As Long() In {New Long() {50, 65436, 160}, New Long() {50, 50, 10}, New Long() {50, 200, 65396}, New Long() {65530, 65436, 104}}
+                setSensCorr1(2, c(0))
+                Assert.True(calibSensForce(c(1)))
+                Assert.Equal(c(2), getSensCorr1(2))
+                Assert.Equal(CStr(c(2)), clsAppIni.WertLesen("Tab-Calibrate", "Sensor-Correction-Force", "", 1024))
             Next
+        End Using
+        ' No reply to the read of the current correction: nothing is computed or stored.
+        Using New Peer("/dev/ttyUSB2", "SYSTEM:cat >/dev/null")
+            strPortName = "/dev/ttyUSB2"
+            Assert.False(calibSensForce(200))
+            Assert.Equal("104", clsAppIni.WertLesen("Tab-Calibrate", "Sensor-Correction-Force", "", 1024))
         End Using
     End Sub
 

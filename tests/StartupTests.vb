@@ -46,6 +46,36 @@ Public Class StartupTests
     End Sub
 
     <Fact>
+    Public Sub AReplyThatArrivesInTwoPartsIsTakenWhole()
+        ' The test is the controller here: it echoes the write in two halves and raises
+        ' DataReceived after each, as the serial driver does when a reply comes in parts.
+        Dim strEnd As String = IO.Path.Combine(IO.Path.GetTempPath(), "gardaria-split")
+        Dim raise As Reflection.MethodInfo = GetType(IO.Ports.SerialPort).GetMethod("OnDataReceived", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(IO.Ports.SerialDataReceivedEventArgs)}, Nothing)
+        Dim chars As Object = Activator.CreateInstance(GetType(IO.Ports.SerialDataReceivedEventArgs), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, New Object() {IO.Ports.SerialData.Chars}, Nothing)
+        Using peerLink As New Peer(OtherPort, "pty,raw,echo=0,link=" & strEnd), spController As New IO.Ports.SerialPort(strEnd)
+            spController.Open()
+            Dim controller As New Threading.Thread(
+                Sub()
+                    Dim bytRequest(7) As Byte, n As Integer
+                    Do While n < 8
+                        n += spController.Read(bytRequest, n, 8 - n)
+                    Loop
+                    For intHalf As Integer = 0 To 4 Step 4
+                        spController.Write(bytRequest, intHalf, 4)
+                        Do While mSP1.BytesToRead < 4
+                            Threading.Thread.Sleep(1)
+                        Loop
+                        raise.Invoke(mSP1, New Object() {chars})
+                    Next
+                End Sub)
+            controller.Start()
+            strPortName = OtherPort
+            Assert.Equal(123L, setSV(1, 123))
+            controller.Join()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AReplyWithABadCRCIsNotTaken()
         ' This peer answers every request with a read reply of 5 whose CRC is wrong.
         NewMaster(FullIni)
