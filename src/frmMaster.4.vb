@@ -119,7 +119,7 @@ Partial Public Class frmMaster
         boolStart = False
 
         ' ----------------- reset measuring state -----------------
-        strMeasureStateCh1 = "OFF"
+        strMeasureStateCh2 = "OFF"
 
         ' Argument 1 switches the force output off before motorState refreshes the shown state.
         setMotorON(2, 1)

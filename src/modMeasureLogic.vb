@@ -201,7 +201,9 @@ Module modMeasureLogic
                     Threading.Thread.Sleep(500)
                 End If
                 System.Windows.Forms.Application.DoEvents()
-            ElseIf bolMotorIntervall And Not bolMessStart And (intMotorOnOffPeriodSec = 0) Then
+            ElseIf bolMotorIntervall And Not bolMessStart And (intMotorOnOffPeriodSec = 0 Or strMeasureStateCh1 <> "ON") Then
+                ' Without a period, or once channel 1 is off (follow-up after the gel point), the
+                ' interval mode waits the measuring interval as above.
                 If intMeasureIntervall > 1 Then
                     For countIntervall = 1 To 2 * intMeasureIntervall
                         Threading.Thread.Sleep(500)
@@ -854,15 +856,16 @@ Module modMeasureLogic
                         End If
 
                         ' A force above the motor limit during calibration aborts the whole
-                        ' sequence. State 3 plus the cancel flag make the block at 972 write the
-                        ' file as "canceled" in this same pass. boolStart stops the outer loop,
-                        ' and the buttons return to the idle step.
+                        ' sequence. In a running calibration (states 1 and 2), state 3 plus the
+                        ' cancel flag make the block below write the file as "canceled" in this
+                        ' same pass; before the first sample no file exists and none is written.
+                        ' boolStart stops the outer loop, and the buttons return to the idle step.
                         If dblProdForce > CDbl(frmMaster.TxtPara1Motor.Text) Then
                             bolMotorOverloadCal = True
-                            intMeasureStateCh2 = 3
+                            If (intMeasureStateCh2 > 0 And intMeasureStateCh2 < 3) Then intMeasureStateCh2 = 3
                             bolAbbrechenCh2 = True
                             boolStart = False
-                            strMeasureStateCh1 = "OFF"
+                            strMeasureStateCh2 = "OFF"
                             setMotorON(2, 1)
                             frmMaster.TxtCh1MotorState.Text = "Overload"
                             frmMaster.BtnCh2StartGel.Enabled = False
@@ -902,6 +905,7 @@ Module modMeasureLogic
                     diffSecondsCh2 = 0
                     lngmeasureSecCh2 = 0
                     measureTimeCh2 = "00:00:00"
+                    boolCalibSensForce = False
                     intMeasureStateCh2 = 1
                     frmMaster.TxtCh2StateMeasure.Text = "Idle in Prog."
                     frmMaster.TxtCh2StateMeasure.BackColor = Color.Orange
@@ -978,11 +982,11 @@ Module modMeasureLogic
                         frmMaster.TxtCh2Tmax.Text = dblTmaxCh2
                         frmMaster.TxtCh2tTmax.Text = measureTimeCh2
                     End If
-                    ' Calibration runs once the idle time is reached, inside a 10 s window. The 10
-                    ' s sleep below blocks the UI thread without DoEvents and moves the elapsed
-                    ' time past the window. The next pass then takes the ElseIf branch and ends
-                    ' the idle phase.
-                    If diffSecondsCh2 >= CLng(frmMaster.CmbToIdleTimeMeas.SelectedItem.ToString) And diffSecondsCh2 <= CLng(frmMaster.CmbToIdleTimeMeas.SelectedItem.ToString) + 10 Then
+                    ' Calibration runs on the first pass once the idle time is reached, and again
+                    ' on the next pass only if it could not read the correction. The 10 s sleep
+                    ' below blocks the UI thread without DoEvents. The pass after a calibration
+                    ' takes the ElseIf branch and ends the idle phase.
+                    If diffSecondsCh2 >= CLng(frmMaster.CmbToIdleTimeMeas.SelectedItem.ToString) And Not boolCalibSensForce Then
                         frmMaster.TxtCh2StateMeasure.Text = "Calibrating"
                         frmMaster.GrpCh2.Refresh()
                         ' Takes the raw, unscaled reading saved in dblCalibForce, not the

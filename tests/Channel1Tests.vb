@@ -99,7 +99,8 @@ Public Class Channel1Tests
     <Fact>
     Public Sub Method3RunsTheMotorInIntervalsToTheMotorLimit()
         Using Peer.Device(DevicePort, 5)
-            Dim frm As frmMaster = StartedMaster(Ch1Ini("3", "2"))
+            ' No stop by temperature, and a follow-up of 12 s at a measuring interval of 3 s.
+            Dim frm As frmMaster = StartedMaster(Ch1Ini("50", "0.2").Replace("Measurement-Interval=1", "Measurement-Interval=3"))
             frm.TxtMotorInterval.Text = "1"
             frm.RBtnCh1Method3.Checked = True
             frm.TxtPara1Motor.Text = "40"
@@ -118,6 +119,10 @@ Public Class Channel1Tests
             Dim strLines As String() = LogLines("_Measure.csv")
             Assert.Contains("Method;3", strLines)
             Assert.True(CDbl(strLines.Single(Function(l) l.EndsWith(";Gel-Pt.;")).Split(";"c)(2)) > 40)
+            ' After the gel point the rows come one measuring interval apart.
+            Dim lngSeconds As Long() = strLines.SkipWhile(Function(l) Not l.EndsWith(";Gel-Pt.;")).Select(Function(l) CLng(TimeSpan.Parse(l.Split(";"c)(0)).TotalSeconds)).ToArray()
+            Assert.True(lngSeconds.Length > 2)
+            Assert.All(lngSeconds.Skip(1).Zip(lngSeconds, Function(a, b) a - b), Sub(d) Assert.True(d >= 3))
         End Using
     End Sub
 

@@ -131,4 +131,18 @@ Public Class Channel2Tests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AMeasuringIntervalLongerThanTheCalibrationWindowStillCalibrates()
+        ' Passes come at about 0, 22 and 44 s, so none falls within 10 s of the 30 s idle time.
+        Using Peer.Device(DevicePort, 1)
+            Dim frm As frmMaster = StartedMaster(FullIni.Replace("Measurement-Interval=5", "Measurement-Interval=21"))
+            frm.CmbToIdleTimeMeas.SelectedItem = "30"
+            Using New WhenThen(Function() frm.BtnCh2StartGel.Enabled, Sub() Click(frm.BtnCh2StopTest))
+                Click(frm.BtnCh2StartIdle)
+            End Using
+
+            Assert.NotEqual("0", clsAppIni.WertLesen("Tab-Calibrate", "Sensor-Correction-Force", "", 1024))
+        End Using
+    End Sub
+
 End Class
