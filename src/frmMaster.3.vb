@@ -39,8 +39,7 @@ Partial Public Class frmMaster
                 boolCheckPath = False
             Catch ex As Exception
                 MsgBox("The log file can not be written, please check the Measurement data directory " & TxtParaFilePath.Text)
-                FolderBrowserDialog1.ShowDialog()
-                TxtParaFilePath.Text = FolderBrowserDialog1.SelectedPath
+                If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then TxtParaFilePath.Text = FolderBrowserDialog1.SelectedPath
                 clsAppIni.WertSchreiben("Tab-Settings", "MeasurementDataDir", TxtParaFilePath.Text)
             End Try
         Loop
@@ -79,6 +78,7 @@ Partial Public Class frmMaster
                 For n = 1 To intMeasureIntervall * 2
                     Thread.Sleep(500)
                     Application.DoEvents()
+                    If boolBreak Then Exit For
                 Next
             Else
                 ' An interval of 1 or less polls every 200 ms.
@@ -108,8 +108,8 @@ Partial Public Class frmMaster
     End Sub
 
     Private Sub Btn151_Click(sender As Object, e As System.EventArgs) Handles BtnParaDir.Click
-        FolderBrowserDialog1.ShowDialog()
-        TxtParaFilePath.Text = FolderBrowserDialog1.SelectedPath
+        ' Cancel keeps the folder as it was.
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then TxtParaFilePath.Text = FolderBrowserDialog1.SelectedPath
         ' Refreshes the log list for the newly chosen folder.
         logFilesList()
     End Sub
@@ -165,7 +165,7 @@ Partial Public Class frmMaster
         ' Method 3 selects interval motor mode, using the on/off period in seconds from
         ' TxtMotorInterval.
         bolMotorIntervall = RBtnCh1Method3.Checked
-        intMotorOnOffPeriodSec = TxtMotorInterval.Text
+        intMotorOnOffPeriodSec = Val(TxtMotorInterval.Text)
 
         BtnCh1StartTest.Enabled = False
         ' Channel 2 stays disabled while channel 1 runs and is re-enabled by Stop.

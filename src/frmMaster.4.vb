@@ -264,6 +264,8 @@ Partial Public Class frmMaster
     Private Sub TxtPara1Motor_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles TxtPara1Motor.Leave
         ' ----------------- Save to Ini -----------------
         If clsAppIni.Pfad <> "" Then
+            ' Text that is not a number is not saved: the box shows the saved limit again.
+            If Not IsNumeric(TxtPara1Motor.Text) Then TxtPara1Motor.Text = clsAppIni.WertLesen("Tab-Settings", "Stopp-Motor-Force-Max-Limit", "", 1024)
             clsAppIni.WertSchreiben("Tab-Settings", "Stopp-Motor-Force-Max-Limit", TxtPara1Motor.Text)
             ' The in-memory limit follows the ini write, so it only changes when an ini path is
             ' set.
@@ -304,7 +306,7 @@ Partial Public Class frmMaster
 
     ''' <summary>
     ''' This fires on every keystroke while Method3 is checked, clearing and rebuilding the chart
-    ''' each time.
+    ''' each time. Text that is not a number, such as an emptied box, keeps the last force.
     ''' </summary>
     Private Sub TxtPara1Motor_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TxtPara1Motor.TextChanged
 
@@ -314,7 +316,7 @@ Partial Public Class frmMaster
             ChartCh1.Series(2).Points.Clear()
             ChartCh1.Series(3).Points.Clear()
 
-            dblForceCalibrated = CDbl(TxtPara1Motor.Text)
+            If IsNumeric(TxtPara1Motor.Text) Then dblForceCalibrated = CDbl(TxtPara1Motor.Text)
 
             initChart(ChartCh1)
         End If

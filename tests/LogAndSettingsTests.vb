@@ -138,6 +138,10 @@ Public Class LogAndSettingsTests
         IO.Directory.CreateDirectory(strOther)
         IO.File.Copy(WriteLog("Resin A"), IO.Path.Combine(strOther, "Resin A_Measure.csv"))
         frm.FolderBrowserDialog1.SelectedPath = strOther
+        Using New Dialogs("Cancel")
+            Click(frm.BtnParaDir)
+        End Using
+        Assert.Equal(DataDir, frm.TxtParaFilePath.Text)
         Using answers As New Dialogs()
             Click(frm.BtnParaDir)
             Assert.Equal({"Browse For Folder"}, answers.Texts)
@@ -195,6 +199,15 @@ Public Class LogAndSettingsTests
         Assert.Equal(70.0, dblMotorOverload)
         Assert.Equal("70", clsAppIni.WertLesen("Tab-Settings", "Stopp-Motor-Force-Max-Limit", "", 1024))
         Assert.Equal("5", clsAppIni.WertLesen("Tab-Settings", "Stopp-Delay", "", 1024))
+
+        ' Emptied to be retyped, with Method 3 on: the gel force stays, and leaving the box empty
+        ' brings the saved limit back.
+        frm.RBtnCh1Method3.Checked = True
+        frm.TxtPara1Motor.Text = ""
+        Assert.Equal(70.0, dblForceCalibrated)
+        Raise(frm.TxtPara1Motor, "OnLeave")
+        Assert.Equal("70", frm.TxtPara1Motor.Text)
+        Assert.Equal("70", clsAppIni.WertLesen("Tab-Settings", "Stopp-Motor-Force-Max-Limit", "", 1024))
     End Sub
 
     <Fact>
