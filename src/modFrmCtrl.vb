@@ -432,8 +432,10 @@ Module modFrmCtrl
 
             For Each LogFile In strCheckFiles
 
-                ' Starts at column 1 for each file, after the checkbox.
+                ' Starts at column 1 for each file, after the checkbox, with no value left from
+                ' the file before.
                 intRowCount = 1
+                ReDim strLogData(15)
 
                 Try                                         'Öffne die gefundene Log-File zum Einlesen
                     Using MyReader As IO.StreamReader = IO.File.OpenText(LogFile) 'Create datastream 

@@ -32,7 +32,7 @@ Module modLanguage
 
                 frmMaster.GrpParaAdjust.Text = "Sensor-Korrektur"
                 frmMaster.LblParaAdjust1.Text = "Sensor Korrektur 1 - Heizung IST:"
-                frmMaster.LblParaAdjust2.Text = "Sensor Korrektur 1 - Probe IST:"
+                frmMaster.LblParaAdjust2.Text = "Sensor Korrektur 2 - Probe IST:"
                 ' Chr(176) is the degree sign in the Windows ANSI code page.
                 frmMaster.Lbl133.Text = Chr(176) & "C"
                 frmMaster.Lbl134.Text = Chr(176) & "C"

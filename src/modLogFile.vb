@@ -23,7 +23,7 @@ Module modLogFile
         Using sr As System.IO.StreamReader = System.IO.File.OpenText(strPath)
 
             While sr.Peek() >= 0
-                strLine = strLine & sr.ReadLine() & vbLf & vbCr
+                strLine = strLine & sr.ReadLine() & vbCrLf
             End While
 
         End Using
