@@ -48,7 +48,7 @@ Partial Public Class frmMaster
 
     ' ----------------- Button-Execution: channel 2 -----------------
 
-    Private Sub BtnCh2StartTest_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCh2StartIdle.Click
+    Private Sub BtnCh2StartIdle_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCh2StartIdle.Click
         Dim corrZaehler As Integer
         ' ----------------- Sensor-Correction -----------------
         If clsAppIni.WertLesen("Tab-Calibrate", "Sensor-Correction-Force-Calib", "", 1024) <> "" Then

@@ -13,8 +13,8 @@ Partial Class frmMaster
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.GrpParaSettingGeneral = New System.Windows.Forms.GroupBox()
         Me.GrpParaAdjustCh2 = New System.Windows.Forms.GroupBox()
-        Me.Lbl136 = New System.Windows.Forms.Label()
-        Me.Lbl135 = New System.Windows.Forms.Label()
+        Me.LblParaAdjust2Ch2Unit = New System.Windows.Forms.Label()
+        Me.LblParaAdjust1Ch2Unit = New System.Windows.Forms.Label()
         Me.TxtParaAdjust2Ch2 = New System.Windows.Forms.TextBox()
         Me.LblParaAdjust2Ch2 = New System.Windows.Forms.Label()
         Me.TxtParaAdjust1Ch2 = New System.Windows.Forms.TextBox()
@@ -25,7 +25,7 @@ Partial Class frmMaster
         Me.LblParaFilePath = New System.Windows.Forms.Label()
         Me.BtnParaDir = New System.Windows.Forms.Button()
         Me.TxtParaFilePath = New System.Windows.Forms.TextBox()
-        Me.Lbl151 = New System.Windows.Forms.Label()
+        Me.LblParaFileInfo = New System.Windows.Forms.Label()
         Me.ComboParaLanguage = New System.Windows.Forms.ComboBox()
         Me.GrpParaSettingMeasure = New System.Windows.Forms.GroupBox()
         Me.TxtMotorInterval = New System.Windows.Forms.ComboBox()
@@ -50,8 +50,8 @@ Partial Class frmMaster
         Me.LblParaStopp2 = New System.Windows.Forms.Label()
         Me.LblParaStopp1 = New System.Windows.Forms.Label()
         Me.GrpParaAdjust = New System.Windows.Forms.GroupBox()
-        Me.Lbl134 = New System.Windows.Forms.Label()
-        Me.Lbl133 = New System.Windows.Forms.Label()
+        Me.LblParaAdjust2Unit = New System.Windows.Forms.Label()
+        Me.LblParaAdjust1Unit = New System.Windows.Forms.Label()
         Me.TxtParaAdjust2 = New System.Windows.Forms.TextBox()
         Me.LblParaAdjust2 = New System.Windows.Forms.Label()
         Me.TxtParaAdjust1 = New System.Windows.Forms.TextBox()
@@ -372,8 +372,8 @@ Partial Class frmMaster
         '
         'GrpParaAdjustCh2
         '
-        Me.GrpParaAdjustCh2.Controls.Add(Me.Lbl136)
-        Me.GrpParaAdjustCh2.Controls.Add(Me.Lbl135)
+        Me.GrpParaAdjustCh2.Controls.Add(Me.LblParaAdjust2Ch2Unit)
+        Me.GrpParaAdjustCh2.Controls.Add(Me.LblParaAdjust1Ch2Unit)
         Me.GrpParaAdjustCh2.Controls.Add(Me.TxtParaAdjust2Ch2)
         Me.GrpParaAdjustCh2.Controls.Add(Me.LblParaAdjust2Ch2)
         Me.GrpParaAdjustCh2.Controls.Add(Me.TxtParaAdjust1Ch2)
@@ -385,26 +385,26 @@ Partial Class frmMaster
         Me.GrpParaAdjustCh2.TabStop = False
         Me.GrpParaAdjustCh2.Text = "Sensor correction Ch2"
         '
-        'Lbl136
+        'LblParaAdjust2Ch2Unit
         '
-        Me.Lbl136.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Lbl136.AutoSize = True
-        Me.Lbl136.Location = New System.Drawing.Point(311, 48)
-        Me.Lbl136.Name = "Lbl136"
-        Me.Lbl136.Size = New System.Drawing.Size(14, 13)
-        Me.Lbl136.TabIndex = 9
-        Me.Lbl136.Text = "F"
-        Me.Lbl136.Visible = False
+        Me.LblParaAdjust2Ch2Unit.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LblParaAdjust2Ch2Unit.AutoSize = True
+        Me.LblParaAdjust2Ch2Unit.Location = New System.Drawing.Point(311, 48)
+        Me.LblParaAdjust2Ch2Unit.Name = "LblParaAdjust2Ch2Unit"
+        Me.LblParaAdjust2Ch2Unit.Size = New System.Drawing.Size(14, 13)
+        Me.LblParaAdjust2Ch2Unit.TabIndex = 9
+        Me.LblParaAdjust2Ch2Unit.Text = "F"
+        Me.LblParaAdjust2Ch2Unit.Visible = False
         '
-        'Lbl135
+        'LblParaAdjust1Ch2Unit
         '
-        Me.Lbl135.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Lbl135.AutoSize = True
-        Me.Lbl135.Location = New System.Drawing.Point(311, 20)
-        Me.Lbl135.Name = "Lbl135"
-        Me.Lbl135.Size = New System.Drawing.Size(14, 13)
-        Me.Lbl135.TabIndex = 8
-        Me.Lbl135.Text = "F"
+        Me.LblParaAdjust1Ch2Unit.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LblParaAdjust1Ch2Unit.AutoSize = True
+        Me.LblParaAdjust1Ch2Unit.Location = New System.Drawing.Point(311, 20)
+        Me.LblParaAdjust1Ch2Unit.Name = "LblParaAdjust1Ch2Unit"
+        Me.LblParaAdjust1Ch2Unit.Size = New System.Drawing.Size(14, 13)
+        Me.LblParaAdjust1Ch2Unit.TabIndex = 8
+        Me.LblParaAdjust1Ch2Unit.Text = "F"
         '
         'TxtParaAdjust2Ch2
         '
@@ -464,7 +464,7 @@ Partial Class frmMaster
         Me.GrpParaFileSetting.Controls.Add(Me.LblParaFilePath)
         Me.GrpParaFileSetting.Controls.Add(Me.BtnParaDir)
         Me.GrpParaFileSetting.Controls.Add(Me.TxtParaFilePath)
-        Me.GrpParaFileSetting.Controls.Add(Me.Lbl151)
+        Me.GrpParaFileSetting.Controls.Add(Me.LblParaFileInfo)
         Me.GrpParaFileSetting.Location = New System.Drawing.Point(7, 279)
         Me.GrpParaFileSetting.Name = "GrpParaFileSetting"
         Me.GrpParaFileSetting.Size = New System.Drawing.Size(846, 95)
@@ -530,15 +530,15 @@ Partial Class frmMaster
         Me.TxtParaFilePath.TabIndex = 5
         Me.TxtParaFilePath.Text = "C:\"
         '
-        'Lbl151
+        'LblParaFileInfo
         '
-        Me.Lbl151.AutoSize = True
-        Me.Lbl151.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Lbl151.Location = New System.Drawing.Point(8, 26)
-        Me.Lbl151.Name = "Lbl151"
-        Me.Lbl151.Size = New System.Drawing.Size(314, 39)
-        Me.Lbl151.TabIndex = 1
-        Me.Lbl151.Text = "The measured / computed data for each measurement will" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "be saved in the log file. For example, this File can view with" & _
+        Me.LblParaFileInfo.AutoSize = True
+        Me.LblParaFileInfo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblParaFileInfo.Location = New System.Drawing.Point(8, 26)
+        Me.LblParaFileInfo.Name = "LblParaFileInfo"
+        Me.LblParaFileInfo.Size = New System.Drawing.Size(314, 39)
+        Me.LblParaFileInfo.TabIndex = 1
+        Me.LblParaFileInfo.Text = "The measured / computed data for each measurement will" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "be saved in the log file. For example, this File can view with" & _
             " Excel" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "and print."
         '
         'ComboParaLanguage
@@ -804,8 +804,8 @@ Partial Class frmMaster
         '
         'GrpParaAdjust
         '
-        Me.GrpParaAdjust.Controls.Add(Me.Lbl134)
-        Me.GrpParaAdjust.Controls.Add(Me.Lbl133)
+        Me.GrpParaAdjust.Controls.Add(Me.LblParaAdjust2Unit)
+        Me.GrpParaAdjust.Controls.Add(Me.LblParaAdjust1Unit)
         Me.GrpParaAdjust.Controls.Add(Me.TxtParaAdjust2)
         Me.GrpParaAdjust.Controls.Add(Me.LblParaAdjust2)
         Me.GrpParaAdjust.Controls.Add(Me.TxtParaAdjust1)
@@ -817,25 +817,25 @@ Partial Class frmMaster
         Me.GrpParaAdjust.TabStop = False
         Me.GrpParaAdjust.Text = "Sensor correction Ch1"
         '
-        'Lbl134
+        'LblParaAdjust2Unit
         '
-        Me.Lbl134.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Lbl134.AutoSize = True
-        Me.Lbl134.Location = New System.Drawing.Point(311, 48)
-        Me.Lbl134.Name = "Lbl134"
-        Me.Lbl134.Size = New System.Drawing.Size(18, 13)
-        Me.Lbl134.TabIndex = 9
-        Me.Lbl134.Text = "'C"
+        Me.LblParaAdjust2Unit.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LblParaAdjust2Unit.AutoSize = True
+        Me.LblParaAdjust2Unit.Location = New System.Drawing.Point(311, 48)
+        Me.LblParaAdjust2Unit.Name = "LblParaAdjust2Unit"
+        Me.LblParaAdjust2Unit.Size = New System.Drawing.Size(18, 13)
+        Me.LblParaAdjust2Unit.TabIndex = 9
+        Me.LblParaAdjust2Unit.Text = "'C"
         '
-        'Lbl133
+        'LblParaAdjust1Unit
         '
-        Me.Lbl133.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Lbl133.AutoSize = True
-        Me.Lbl133.Location = New System.Drawing.Point(311, 20)
-        Me.Lbl133.Name = "Lbl133"
-        Me.Lbl133.Size = New System.Drawing.Size(18, 13)
-        Me.Lbl133.TabIndex = 8
-        Me.Lbl133.Text = "'C"
+        Me.LblParaAdjust1Unit.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LblParaAdjust1Unit.AutoSize = True
+        Me.LblParaAdjust1Unit.Location = New System.Drawing.Point(311, 20)
+        Me.LblParaAdjust1Unit.Name = "LblParaAdjust1Unit"
+        Me.LblParaAdjust1Unit.Size = New System.Drawing.Size(18, 13)
+        Me.LblParaAdjust1Unit.TabIndex = 8
+        Me.LblParaAdjust1Unit.Text = "'C"
         '
         'TxtParaAdjust2
         '

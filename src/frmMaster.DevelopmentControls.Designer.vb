@@ -20,8 +20,8 @@ Partial Class frmMaster
     Friend WithEvents TxtCh1LogFile As System.Windows.Forms.TextBox
     Friend WithEvents BtnProtDel As System.Windows.Forms.Button
     Friend WithEvents GrpParaAdjustCh2 As System.Windows.Forms.GroupBox
-    Friend WithEvents Lbl136 As System.Windows.Forms.Label
-    Friend WithEvents Lbl135 As System.Windows.Forms.Label
+    Friend WithEvents LblParaAdjust2Ch2Unit As System.Windows.Forms.Label
+    Friend WithEvents LblParaAdjust1Ch2Unit As System.Windows.Forms.Label
     Friend WithEvents TxtParaAdjust2Ch2 As System.Windows.Forms.TextBox
     Friend WithEvents LblParaAdjust2Ch2 As System.Windows.Forms.Label
     Friend WithEvents TxtParaAdjust1Ch2 As System.Windows.Forms.TextBox

@@ -48,7 +48,7 @@ Partial Class frmMaster
     Friend WithEvents LblParaStopp1Unit As System.Windows.Forms.Label
     Friend WithEvents LblParaStopp3Unit As System.Windows.Forms.Label
     Friend WithEvents ComboParaLanguage As System.Windows.Forms.ComboBox
-    Friend WithEvents Lbl151 As System.Windows.Forms.Label
+    Friend WithEvents LblParaFileInfo As System.Windows.Forms.Label
     Friend WithEvents TxtParaFileNr As System.Windows.Forms.TextBox
     Friend WithEvents LblParaFileNr As System.Windows.Forms.Label
     Friend WithEvents LblParaFilePath As System.Windows.Forms.Label
@@ -86,8 +86,8 @@ Partial Class frmMaster
     Friend WithEvents TxtParaAdjust2 As System.Windows.Forms.TextBox
     Friend WithEvents LblParaAdjust2 As System.Windows.Forms.Label
     Friend WithEvents LblParaIntervalUnit As System.Windows.Forms.Label
-    Friend WithEvents Lbl134 As System.Windows.Forms.Label
-    Friend WithEvents Lbl133 As System.Windows.Forms.Label
+    Friend WithEvents LblParaAdjust2Unit As System.Windows.Forms.Label
+    Friend WithEvents LblParaAdjust1Unit As System.Windows.Forms.Label
     Friend WithEvents LblParaStopp3 As System.Windows.Forms.Label
     Friend WithEvents TxtCh1SetHeatSV1 As System.Windows.Forms.TextBox
     Friend WithEvents BtnCh1SetHeatSV1 As System.Windows.Forms.Button

@@ -16,7 +16,7 @@ Partial Public Class frmMaster
         End If
     End Sub
 
-    Private Sub frmMaster_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub frmMaster_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Dim n As Integer
         boolCheckPath = True
         initFormLoad()
@@ -96,7 +96,7 @@ Partial Public Class frmMaster
         strPortName = ComboCOM.SelectedItem
     End Sub
 
-    Private Sub ComboBox141_DropDownClosed(sender As Object, e As System.EventArgs) Handles ComboParaLanguage.DropDownClosed
+    Private Sub ComboParaLanguage_DropDownClosed(sender As Object, e As System.EventArgs) Handles ComboParaLanguage.DropDownClosed
         'Language
         If ComboParaLanguage.SelectedIndex = 0 Then
             setLanguage(0)
@@ -107,7 +107,7 @@ Partial Public Class frmMaster
         End If
     End Sub
 
-    Private Sub Btn151_Click(sender As Object, e As System.EventArgs) Handles BtnParaDir.Click
+    Private Sub BtnParaDir_Click(sender As Object, e As System.EventArgs) Handles BtnParaDir.Click
         ' Cancel keeps the folder as it was.
         If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then TxtParaFilePath.Text = FolderBrowserDialog1.SelectedPath
         ' Refreshes the log list for the newly chosen folder.
@@ -127,11 +127,11 @@ Partial Public Class frmMaster
         End If
     End Sub
 
-    Private Sub CheckBox331_CheckedChanged(sender As Object, e As System.EventArgs) Handles CheckCh1Temp.CheckedChanged
+    Private Sub CheckCh1Temp_CheckedChanged(sender As Object, e As System.EventArgs) Handles CheckCh1Temp.CheckedChanged
         measuringFieldsLogic()
     End Sub
 
-    Private Sub CheckBox332_CheckedChanged(sender As Object, e As System.EventArgs) Handles CheckCh1Heat.CheckedChanged
+    Private Sub CheckCh1Heat_CheckedChanged(sender As Object, e As System.EventArgs) Handles CheckCh1Heat.CheckedChanged
         measuringFieldsLogic()
     End Sub
 
@@ -155,7 +155,7 @@ Partial Public Class frmMaster
         End If
     End Sub
 
-    Private Sub BtnParaMeasure_Click(sender As Object, e As System.EventArgs) Handles BtnCh1StartTest.Click
+    Private Sub BtnCh1StartTest_Click(sender As Object, e As System.EventArgs) Handles BtnCh1StartTest.Click
         ' The method radio buttons stay locked until Stop, so the method can't change while a test
         ' runs.
         RBtnCh1Method1.Enabled = False

@@ -34,8 +34,8 @@ Module modLanguage
                 frmMaster.LblParaAdjust1.Text = "Sensor Korrektur 1 - Heizung IST:"
                 frmMaster.LblParaAdjust2.Text = "Sensor Korrektur 2 - Probe IST:"
                 ' Chr(176) is the degree sign in the Windows ANSI code page.
-                frmMaster.Lbl133.Text = Chr(176) & "C"
-                frmMaster.Lbl134.Text = Chr(176) & "C"
+                frmMaster.LblParaAdjust1Unit.Text = Chr(176) & "C"
+                frmMaster.LblParaAdjust2Unit.Text = Chr(176) & "C"
 
                 frmMaster.GrpParaSettingMeasure.Text = "Einstellung"
                 ' Line breaks are written into the text, so the label wraps at these fixed points.
@@ -54,7 +54,7 @@ Module modLanguage
 
                 'Tab1 - Datei ablage
                 frmMaster.GrpParaFileSetting.Text = "Dateiablage"
-                frmMaster.Lbl151.Text = "Die gemessenen / berechneten Daten werden für jede Messung in" & vbLf & vbCr _
+                frmMaster.LblParaFileInfo.Text = "Die gemessenen / berechneten Daten werden für jede Messung in" & vbLf & vbCr _
                                           & "der Protokolldatei gespeichert. Diese kann z.B. mit Excel eingesehen" & vbLf & vbCr _
                                           & "und gedruckt werden. Der Dateiname für diese Protokolldatei muss" & vbLf & vbCr _
                                           & "hier angegeben werden."
