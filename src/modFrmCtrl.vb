@@ -243,7 +243,7 @@ Module modFrmCtrl
         End If
 
         chartName.Series(0).Points.AddXY(0, 0)
-        If chartName.Name.ToString = "ChartLogForce" Then
+        If chartName.Name = "ChartLogForce" Then
 
         End If
 
@@ -440,7 +440,7 @@ Module modFrmCtrl
                 Try                                         'Öffne die gefundene Log-File zum Einlesen
                     Using MyReader As IO.StreamReader = IO.File.OpenText(LogFile) 'Create datastream 
                         strLogData(0) = False                                   'default checkbox not checked
-                        strLogData(15) = LogFile.ToString                       'add the last Column with the path
+                        strLogData(15) = LogFile                       'add the last Column with the path
                         ' Reads at most 14 header lines, one per column 1 to 14.
                         Do While MyReader.Peek >= 0 And intRowCount < 15        'read files by row and separates
                             strTemp = MyReader.ReadLine()                       ' the keyinput after ";"
@@ -465,7 +465,7 @@ Module modFrmCtrl
                     frmMaster.DataGridView1.Rows.Add(strLogData)            'add all row-elements
                 Catch exp As Exception                                      'Meldung bei Fehler
                     ' A file that cannot be read gets no row; listing goes on with the next file.
-                    MsgBox(LogFile.ToString & ": konnte nicht geöffnet werden, bitte alle Log-Files schliessen")
+                    MsgBox(LogFile & ": konnte nicht geöffnet werden, bitte alle Log-Files schliessen")
                 End Try                                                     'Ende der Log-File-Reihe
 
             Next
@@ -637,7 +637,7 @@ Module modFrmCtrl
                                 ' An optional fifth field "Gel-Pt." marks the gel point; its
                                 ' vertical line reaches two above the force value.
                                 If strLogDataSet.Count >= 5 Then
-                                    If strLogDataSet(4).ToString = "Gel-Pt." Then                                       'if last column field equals Gel-Pt. then Draw a vline
+                                    If strLogDataSet(4) = "Gel-Pt." Then                                       'if last column field equals Gel-Pt. then Draw a vline
                                         frmMaster.ChartLogForce.Series(2).Points.AddXY(lngTimeStamp / 60, 0)
                                         frmMaster.ChartLogForce.Series(2).Points.AddXY(lngTimeStamp / 60, CDbl(strLogDataSet(2)) + 2)
                                         frmMaster.ChartLogForce.Series(2).LegendText = "Gel Pt."

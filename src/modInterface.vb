@@ -18,8 +18,8 @@ Module modInterface
     'Funktioncode
     Public Const fcSend As Byte = 6
     ''' <summary>
-    ''' These match the Modbus function codes the functions below pass as literals: 6 writes a
-    ''' single register and 3 reads holding registers.
+    ''' The Modbus function codes that the functions below send: fcSend (6) writes a single
+    ''' register and fcReceive (3) reads holding registers.
     ''' </summary>
     Public Const fcReceive As Byte = 3
     Public Const EV1 As Byte = 4
@@ -165,11 +165,11 @@ Module modInterface
         Dim intSelectedCOM As Integer = 0 'default zurücksetzen
         Dim i As Integer = 0
         Dim j As Integer
-        Dim strTmp As String = clsAppIni.WertLesen("General", "Interface", "", 1024)
+        Dim strSavedPort As String = clsAppIni.WertLesen("General", "Interface", "", 1024)
 
         frmMaster.ComboCOM.Items.Add("automatically")
 
-        If strTmp <> "" Then frmMaster.ComboCOM.Items.Add(strTmp)
+        If strSavedPort <> "" Then frmMaster.ComboCOM.Items.Add(strSavedPort)
 
         For j = 1 To IO.Ports.SerialPort.GetPortNames.Count
 
@@ -180,7 +180,7 @@ Module modInterface
 
                 frmMaster.ComboCOM.Items.Add(strPortName)
 
-                If strTmp = strPortName Then intSelectedCOM = frmMaster.ComboCOM.Items.Count - 1
+                If strSavedPort = strPortName Then intSelectedCOM = frmMaster.ComboCOM.Items.Count - 1
             Catch ex As Exception
             End Try
 
@@ -203,9 +203,9 @@ Module modInterface
         Dim intSelectedCOM As Integer = 0 'default zurücksetzen
         Dim strSensChckInit As String = ""
         Dim i, j, intErrWhere As Integer
-        Dim strSensCorrInit As String = ""
+        Dim strSavedPort As String = ""
         Dim bolPortFound As Boolean = False
-        Dim Delta As Integer = 999
+        Dim intReadBack As Integer = 999
         Dim Ch1Init, Ch2Init As Integer
         bolCh1 = False
         bolCh2 = False
@@ -213,17 +213,17 @@ Module modInterface
 
         closeInterface()
         intSelectedCOM = 0 'default zurücksetzen
-        strSensCorrInit = clsAppIni.WertLesen("General", "Interface", "", 1024)
+        strSavedPort = clsAppIni.WertLesen("General", "Interface", "", 1024)
 
         frmMaster.ComboCOM.Items.Add("automatically")
 
         'Suche nach Int-Speicher und Wechsel auf diesen in Auswahl-Liste wenn noch vorhanden       
-        If strSensCorrInit <> "" Then
+        If strSavedPort <> "" Then
             ' Finds the index of the saved port among the current port names so the automatic
             ' search starts there.
             For j = 1 To IO.Ports.SerialPort.GetPortNames.Count
 
-                If (strSensCorrInit = IO.Ports.SerialPort.GetPortNames(intSelectedCOM)) Then
+                If (strSavedPort = IO.Ports.SerialPort.GetPortNames(intSelectedCOM)) Then
                     bolPortFound = True
                     Exit For
                 End If
@@ -274,14 +274,14 @@ Module modInterface
                         setSensCorr1(1, Ch1Init + intErrWhere)
                         'Neuen Sensro-Korrekturwert lesen
                         For i = 0 To intDelay
-                            Delta = getSensCorr1(1)
-                            If Delta <> 32768 Then
+                            intReadBack = getSensCorr1(1)
+                            If intReadBack <> 32768 Then
                                 Exit For
                             End If
                             System.Threading.Thread.Sleep(100)
                         Next
                         'Wenn veschiebung um +-1 übereinstimmt dann Wert zurückstellen
-                        If Delta = Ch1Init + intErrWhere Then
+                        If intReadBack = Ch1Init + intErrWhere Then
                             setSensCorr1(1, Ch1Init)
                             strSensChckInit = "Ch1=OK  "
                             bolCh1 = True
@@ -307,14 +307,14 @@ Module modInterface
                         setSensCorr1(2, Ch2Init + intErrWhere)
                         'Neuen Sensro-Korrekturwert lesen
                         For i = 0 To intDelay
-                            Delta = getSensCorr1(2)
-                            If Delta <> 32768 Then
+                            intReadBack = getSensCorr1(2)
+                            If intReadBack <> 32768 Then
                                 Exit For
                             End If
                             System.Threading.Thread.Sleep(100)
                         Next
                         'Wenn veschiebung um +-1 übereinstimmt dann Wert zurückstellen
-                        If Delta = Ch2Init + intErrWhere Then
+                        If intReadBack = Ch2Init + intErrWhere Then
                             setSensCorr1(2, Ch2Init)
                             strSensChckInit = strSensChckInit & "Ch2=OK  "
                             bolCh2 = True
@@ -331,7 +331,7 @@ Module modInterface
                         frmMaster.TxtParaInterfaceState.Text = strPortName & ": " & strSensChckInit
                         frmMaster.TxtParaInterfaceState.BackColor = Color.LimeGreen
                         frmMaster.ComboCOM.SelectedItem = strPortName
-                        If strPortName <> strSensCorrInit Then
+                        If strPortName <> strSavedPort Then
                             clsAppIni.WertSchreiben("General", "Interface", strPortName)
                         End If
 
@@ -386,14 +386,14 @@ Module modInterface
                     setSensCorr1(1, Ch1Init + intErrWhere)
                     'Neuen Sensro-Korrekturwert lesen
                     For i = 0 To intDelay
-                        Delta = getSensCorr1(1)
-                        If Delta <> 32768 Then
+                        intReadBack = getSensCorr1(1)
+                        If intReadBack <> 32768 Then
                             Exit For
                         End If
                         System.Threading.Thread.Sleep(100)
                     Next
                     'Wenn veschiebung um +-1 übereinstimmt dann Wert zurückstellen
-                    If Delta = Ch1Init + intErrWhere Then
+                    If intReadBack = Ch1Init + intErrWhere Then
                         setSensCorr1(1, Ch1Init)
                         strSensChckInit = "Ch1=OK  "
                         bolCh1 = True
@@ -419,14 +419,14 @@ Module modInterface
                     setSensCorr1(2, Ch2Init + intErrWhere)
                     'Neuen Sensro-Korrekturwert lesen
                     For i = 0 To intDelay
-                        Delta = getSensCorr1(2)
-                        If Delta <> 32768 Then
+                        intReadBack = getSensCorr1(2)
+                        If intReadBack <> 32768 Then
                             Exit For
                         End If
                         System.Threading.Thread.Sleep(100)
                     Next
                     'Wenn veschiebung um +-1 übereinstimmt dann Wert zurückstellen
-                    If Delta = Ch2Init + intErrWhere Then
+                    If intReadBack = Ch2Init + intErrWhere Then
                         setSensCorr1(2, Ch2Init)
                         strSensChckInit = strSensChckInit & "Ch2=OK  "
                         bolCh2 = True
@@ -441,7 +441,7 @@ Module modInterface
                     frmMaster.TxtParaInterfaceState.Text = strPortName & ": " & strSensChckInit
                     frmMaster.TxtParaInterfaceState.BackColor = Color.LimeGreen
                     frmMaster.ComboCOM.SelectedItem = strPortName
-                    If strPortName <> strSensCorrInit Then
+                    If strPortName <> strSavedPort Then
                         clsAppIni.WertSchreiben("General", "Interface", strPortName)
                     End If
                     Return True
@@ -506,7 +506,7 @@ Module modInterface
                 mSP1.Open()   'COM Port öffnen
 
             Catch ex As Exception
-                MsgBox(ex.Message.ToString)
+                MsgBox(ex.Message)
                 ' The port stays closed and the exception goes on to the caller, so checkPorts
                 ' does not list the port and the Try blocks in checkInterface catch it.
                 boolStart = False
@@ -711,13 +711,12 @@ Module modInterface
     ''' </summary>
     Function setSV(ByVal slaveAdr As Integer, ByVal intSV As Integer) As Long
         Dim ReceiveValue As Byte() = {&HFF, &HFF}
-        Dim bolControl As Boolean
 
         'Aufruf von sendCommand für das Schreiben von Werten
         'Eingabe zu versendender Wert in Digits 0 - 3200
         'Rückgabe von Funktionen wird nur geprüft nicht erhoben
         'Funktionsschutzcode wird mit 0 angegeben Anbindung an MVC für die Konfiguration
-        bolControl = sendCommand(slaveAdr, 6, 0, 1, intSV, ReceiveValue)     'einstellen des Sollwertes
+        sendCommand(slaveAdr, fcSend, 0, 1, intSV, ReceiveValue)     'einstellen des Sollwertes
         setSV = 256 * ReceiveValue(0) + ReceiveValue(1)
 
     End Function
@@ -733,9 +732,8 @@ Module modInterface
         'Rückgabe von Funktionen wird nur geprüft nicht erhoben
         'Funktionsschutzcode wird mit 0 angegeben Anbindung an MVC für die Konfiguration
         Dim ReceiveValue As Byte() = {&HFF, &HFF}
-        Dim bolControl As Boolean
 
-        bolControl = sendCommand(slaveAdr, 6, 0, 21, intSensCorr2, ReceiveValue)
+        sendCommand(slaveAdr, fcSend, 0, 21, intSensCorr2, ReceiveValue)
         setSensCorr1 = 256 * ReceiveValue(0) + ReceiveValue(1)
 
     End Function
@@ -750,9 +748,8 @@ Module modInterface
         'Rückgabe von Funktionen wird nur geprüft nicht erhoben
         'Funktionsschutzcode wird mit 0 angegeben Anbindung an MVC für die Konfiguration
         Dim ReceiveValue As Byte() = {&HFF, &HFF}
-        Dim bolControl As Boolean
 
-        bolControl = sendCommand(slaveAdr, 6, 0, 84, intSensCorr2, ReceiveValue)
+        sendCommand(slaveAdr, fcSend, 0, 84, intSensCorr2, ReceiveValue)
         setSensCorr2 = 256 * ReceiveValue(0) + ReceiveValue(1)
 
     End Function
@@ -774,7 +771,6 @@ Module modInterface
         Dim lngMinForce As Long
         Dim lngSensCorr2Value As Long = getSensCorr1(2)
         Dim intBuffer As Integer
-        Dim intSetOffSet As Integer
         If lngSensCorr2Value = &H8000 Then Return False
 
         If lngForceValue > 64000 Then
@@ -785,20 +781,17 @@ Module modInterface
             ' 50 + 100 + 10 = 160. A fractional offset is rounded when stored in intBuffer. A
             ' negative correction wraps as 16 bits: 65530 (-6) gives 65640 - 65536 = 104.
             intBuffer = lngSensCorr2Value - lngMinForce + dblForceOffSet 'Force verschiebung verkleinern
-            intSetOffSet = intBuffer
             If intBuffer > 65535 Then intBuffer = intBuffer - 65536
 
         ElseIf lngForceValue = lngSensCorr2Value Then
             ' A reading equal to the current correction sets the correction to the offset alone,
             ' 10 by default.
             intBuffer = dblForceOffSet
-            intSetOffSet = intBuffer
         ElseIf lngForceValue > 5 Then
             'aktuellen entfernen
             lngMinForce = lngForceValue
             ' Example: correction 50, reading 200 and offset 10 give 50 - 190 = -140.
             intBuffer = lngSensCorr2Value - (lngMinForce - dblForceOffSet)
-            intSetOffSet = intBuffer
             ' Negative results go out as 16-bit two's complement: -140 becomes 65396, which
             ' getSensCorr1 accepts because it lies above 61536.
             If intBuffer < 0 Then intBuffer = 65536 + intBuffer
@@ -820,9 +813,8 @@ Module modInterface
     ''' </summary>
     Function setMotorON(ByVal slaveAdr As Integer, ByVal intMotComand As Integer) As Long
         Dim ReceiveValue As Byte() = {&HFF, &HFF}
-        Dim bolControl As Boolean
 
-        bolControl = sendCommand(slaveAdr, 6, 0, 55, intMotComand, ReceiveValue)
+        sendCommand(slaveAdr, fcSend, 0, 55, intMotComand, ReceiveValue)
         setMotorON = 256 * ReceiveValue(0) + ReceiveValue(1)
     End Function
 
@@ -836,9 +828,8 @@ Module modInterface
         'Rückgabe von Funktionen wird nur geprüft nicht erhoben
         'Funktionsschutzcode wird mit 1 angegeben Anbindung an MVC für die Kalibrierung
         Dim ReceiveValue As Byte() = {&HFF, &HFF}            'Für Empfangene Bytes
-        Dim bolControl As Boolean
 
-        bolControl = sendCommand(slaveAdr, 3, 0, 1, 1, ReceiveValue)
+        sendCommand(slaveAdr, fcReceive, 0, 1, 1, ReceiveValue)
         'mit sendCommand der Wert geladen - durchführen des Calculates im Return
         getSV = 256 * ReceiveValue(0) + ReceiveValue(1)
 
@@ -854,12 +845,11 @@ Module modInterface
         'Rückgabe von Funktionen wird nur geprüft nicht erhoben
         'Funktionsschutzcode wird mit 1 angegeben Anbindung an MVC für die Kalibrierung
         Dim ReceiveValue As Byte() = {&HFF, &HFF}
-        Dim bolControl As Boolean
         getPV1 = &HFFFF
 
         Dim intCounter As Integer
-        For intCounter = 1 To intSendAttempts * 1 Step 2
-            bolControl = sendCommand(slaveAdr, 3, 0, 128, 1, ReceiveValue)
+        For intCounter = 1 To intSendAttempts Step 2
+            sendCommand(slaveAdr, fcReceive, 0, 128, 1, ReceiveValue)
             getPV1 = 256 * ReceiveValue(0) + ReceiveValue(1)
             If getPV1 <= 4000 Then
                 Exit For
@@ -877,13 +867,12 @@ Module modInterface
         'Rückgabe von Funktionen wird nur geprüft nicht erhoben
         'Funktionsschutzcode wird mit 1 angegeben Anbindung an MVC für die Kalibrierung
         Dim ReceiveValue As Byte() = {&HFF, &HFF}
-        Dim bolControl As Boolean
         getPV2 = &HFFFF
 
         Dim intCounter As Integer
 
-        For intCounter = 1 To intSendAttempts * 1 Step 2
-            bolControl = sendCommand(slaveAdr, 3, 0, 136, 1, ReceiveValue)
+        For intCounter = 1 To intSendAttempts Step 2
+            sendCommand(slaveAdr, fcReceive, 0, 136, 1, ReceiveValue)
             getPV2 = 256 * ReceiveValue(0) + ReceiveValue(1)
             If getPV2 <= 4000 Then
                 Exit For
@@ -900,12 +889,11 @@ Module modInterface
     Function getSensCorr1(ByVal slaveAdr As Integer) As Long
 
         Dim ReceiveValue As Byte() = {&H80, &H0}
-        Dim bolControl As Boolean
         Dim intCounter As Integer
 
         getSensCorr1 = &H8000
-        For intCounter = 1 To intSendAttempts * 1 Step 2
-            bolControl = sendCommand(slaveAdr, 3, 0, 21, 1, ReceiveValue)
+        For intCounter = 1 To intSendAttempts Step 2
+            sendCommand(slaveAdr, fcReceive, 0, 21, 1, ReceiveValue)
             getSensCorr1 = 256 * ReceiveValue(0) + ReceiveValue(1)
             ' Outside this range the last value read is returned after the second try.
             If getSensCorr1 <= 4000 Or getSensCorr1 >= 61536 Then
@@ -921,12 +909,11 @@ Module modInterface
     Function getSensCorr2(ByVal slaveAdr As Integer) As Long
 
         Dim ReceiveValue As Byte() = {&H80, &H0}
-        Dim bolControl As Boolean
         Dim intCounter As Integer
 
         getSensCorr2 = &H8000
-        For intCounter = 1 To intSendAttempts * 1 Step 2
-            bolControl = sendCommand(slaveAdr, 3, 0, 84, 1, ReceiveValue)
+        For intCounter = 1 To intSendAttempts Step 2
+            sendCommand(slaveAdr, fcReceive, 0, 84, 1, ReceiveValue)
             getSensCorr2 = 256 * ReceiveValue(0) + ReceiveValue(1)
             If getSensCorr2 <= 4000 Or getSensCorr2 >= 61536 Then
                 Exit For
@@ -947,8 +934,8 @@ Module modInterface
 
         intResult = &HFFFF
         Dim strBuffer As String = "ERR"
-        For intCounter = 1 To intSendAttempts * 1   'jeden 2.ten cycle kein Sensor an alle 6 probieren 3x --  also 12 
-            bolControl = sendCommand(slaveAdr, 3, 0, 133, 1, ReceiveValue)
+        For intCounter = 1 To intSendAttempts   'jeden 2.ten cycle kein Sensor an alle 6 probieren 3x --  also 12 
+            bolControl = sendCommand(slaveAdr, fcReceive, 0, 133, 1, ReceiveValue)
             intResult = 256 * ReceiveValue(0) + ReceiveValue(1)
             If intResult = &HFFFF Then
                 ' Adding one here on top of the loop's own step skips a count. With
@@ -983,8 +970,8 @@ Module modInterface
 
         intResult = &HFFFF
         Dim strBuffer As String = "ERR"
-        For intCounter = 1 To intSendAttempts * 1   'jeden 2.ten cycle kein Sensor an alle 6 probieren 3x --  also 12
-            bolControl = sendCommand(slaveAdr, 3, 0, 133, 1, ReceiveValue)
+        For intCounter = 1 To intSendAttempts   'jeden 2.ten cycle kein Sensor an alle 6 probieren 3x --  also 12
+            bolControl = sendCommand(slaveAdr, fcReceive, 0, 133, 1, ReceiveValue)
             intResult = 256 * ReceiveValue(0) + ReceiveValue(1)
             If intResult = &HFFFF Then
                 intCounter = intCounter + 1 'kein Abug bei counter weil immer auf ERR steht - abummsen des Versuchs soll Probieren lassen
@@ -1019,8 +1006,8 @@ Module modInterface
 
         intResult = &HFFFF
         Dim strBuffer As String = "ERR"
-        For intCounter = 1 To intSendAttempts * 1  'jeden 2.ten cycle kein Sensor an alle 6 probieren 3x --  also 12
-            bolControl = sendCommand(slaveAdr, 3, 0, 133, 1, ReceiveValue)
+        For intCounter = 1 To intSendAttempts  'jeden 2.ten cycle kein Sensor an alle 6 probieren 3x --  also 12
+            bolControl = sendCommand(slaveAdr, fcReceive, 0, 133, 1, ReceiveValue)
             intResult = 256 * ReceiveValue(0) + ReceiveValue(1)
             If intResult = &HFFFF Then
                 intCounter = intCounter + 1 'kein Abug bei counter weil immer auf ERR steht - abummsen des Versuchs soll Probieren lassen
