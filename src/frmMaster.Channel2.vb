@@ -1,7 +1,7 @@
 Partial Public Class frmMaster
     Inherits System.Windows.Forms.Form
 
-    ' ----------------- Button-Execution: channel 1 -----------------
+    ' ----------------- Button-Execution: channel 2 -----------------
 
     Private Sub CheckCh2Heat_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         measuringFieldsLogic()
@@ -9,8 +9,6 @@ Partial Public Class frmMaster
     Private Sub CheckCh2Heat_CheckedChanged_1(ByVal sender As Object, ByVal e As EventArgs) Handles CheckCh2Heat.CheckedChanged
         measuringFieldsLogic()
     End Sub
-
-    ' ----------------- Button-Execution: Channel 1 -----------------
 
     Private Sub BtnCh2SetHeatSV1_Click(ByVal sender As Object, ByVal e As EventArgs)
 
@@ -45,8 +43,6 @@ Partial Public Class frmMaster
         End If
     End Sub
 
-
-    ' ----------------- Button-Execution: channel 2 -----------------
 
     Private Sub BtnCh2StartIdle_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCh2StartIdle.Click
         Dim corrZaehler As Integer
@@ -278,10 +274,6 @@ Partial Public Class frmMaster
             clsAppIni.WertSchreiben("Tab-Settings", "Stopp-Delay", TxtParaStopp2.Text)
         End If
     End Sub
-
-    ' ----------------------------------------------------------------
-    ' ----------------- METHODE PROGRAMMIERUNG: CHANNEL 2 ------------
-    ' ----------------------------------------------------------------
 
 
     Private Sub RBtnCh1Method3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles RBtnCh1Method3.CheckedChanged

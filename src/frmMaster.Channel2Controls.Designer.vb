@@ -8,13 +8,6 @@ Partial Public Class frmMaster
     Friend WithEvents LblMotorState As System.Windows.Forms.Label
     Friend WithEvents TxtCh1StartForce As System.Windows.Forms.TextBox
     Friend WithEvents LblCh1StartForce As System.Windows.Forms.Label
-    ''' <summary>
-    ''' Channel 2's controls are not a renamed copy of channel 1's. It has separate idle and gel
-    ''' readouts (TxtCh2IdleForce, TxtCh2IdleTime, TxtCh2IdleTemp, TxtCh2GelForce, TxtCh2GelTime,
-    ''' TxtCh2GelTemp) and two start buttons (BtnCh2StartIdle, BtnCh2StartGel). Channel 1 has single
-    ''' ProdForce, TestTime and ProdTemp fields and one BtnCh1StartTest, and it has TxtCh1GelTime,
-    ''' TxtCh1ChargeNr and TxtCh1MixRatio, which channel 2 lacks.
-    ''' </summary>
     Friend WithEvents GrpCh2 As System.Windows.Forms.GroupBox
     Friend WithEvents TxtCh2StartForce As System.Windows.Forms.TextBox
     Friend WithEvents TxtCh2MotorState As System.Windows.Forms.RadioButton
@@ -74,17 +67,13 @@ Partial Public Class frmMaster
     Friend WithEvents ChartLogForce As System.Windows.Forms.DataVisualization.Charting.Chart
     Friend WithEvents LblMethode As System.Windows.Forms.Label
     Friend WithEvents RBtnCh1Method3 As System.Windows.Forms.RadioButton
-    ''' <summary>
-    ''' TxtMotorInterval is a ComboBox as well, so the same rules as TxtParaInterval apply to
-    ''' reading its value.
-    ''' </summary>
     Friend WithEvents TxtMotorInterval As System.Windows.Forms.ComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' boolCheckPath starts as False until some code assigns it. Because it is Public, any code
-    ''' holding a reference to the form can change it.
+    ''' True while the Shown handler still looks for a data folder that a log file can be written
+    ''' to.
     ''' </summary>
     Public boolCheckPath As Boolean
 

@@ -3,7 +3,7 @@ Imports System.Diagnostics
 Imports System.Data.OleDb
 Imports System.IO
 Imports System.ComponentModel
-Imports System.Windows.Forms.DataVisualization.Charting     ' VS2010: add reference to Forms.Dataviz.dll
+Imports System.Windows.Forms.DataVisualization.Charting     ' VS2010: add reference to System.Windows.Forms.DataVisualization.dll
 
 
 Partial Public Class frmMaster
