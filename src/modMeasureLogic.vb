@@ -579,8 +579,9 @@ Module modMeasureLogic
                     frmMaster.TxtCh1TestTime.Text = measureTimeCh1
 
                     ' Values of 401 or more are failed or out-of-range reads, shown as "****".
-                    ' Rows holding them are skipped.
-                    If dblProdTempCh1 < 401 And heatingIstCh1 < 401 Then
+                    ' Rows holding them are skipped. A close handled by a DoEvents above has
+                    ' already finished the run's file and left this state, so no row follows it.
+                    If dblProdTempCh1 < 401 And heatingIstCh1 < 401 And intMeasureStateCh1 = 1 Then
                         writeTextToFile(strLogPath1 & "_Measure_Temp.csv", measureTimeCh1 & ";" & frmMaster.TxtCh1ProdTemp.Text & ";" & dblProdForce & ";" & heatingIstCh1)
                     End If
 
@@ -631,10 +632,10 @@ Module modMeasureLogic
                     If Not bolMotorOverloadMeas Then
                         setGelPtLine(frmMaster.ChartCh1, 1, dblProdForce, dblProdTempCh1)
                         frmMaster.TxtCh1GelTime.Text = measureTimeCh1
-                        writeTextToFile(strLogPath1 & "_Measure_Temp.csv", measureTimeCh1 & ";" & frmMaster.TxtCh1ProdTemp.Text & ";" & dblProdForce & ";" & heatingIstCh1 & ";Gel-Pt.;")
+                        If intMeasureStateCh1 = 2 Then writeTextToFile(strLogPath1 & "_Measure_Temp.csv", measureTimeCh1 & ";" & frmMaster.TxtCh1ProdTemp.Text & ";" & dblProdForce & ";" & heatingIstCh1 & ";Gel-Pt.;")
                     Else
                         frmMaster.TxtCh1MotorState.Text = "Overload"
-                        writeTextToFile(strLogPath1 & "_Measure_Temp.csv", measureTimeCh1 & ";" & frmMaster.TxtCh1ProdTemp.Text & ";" & dblProdForce & ";" & heatingIstCh1 & ";Motor Overload;")
+                        If intMeasureStateCh1 = 2 Then writeTextToFile(strLogPath1 & "_Measure_Temp.csv", measureTimeCh1 & ";" & frmMaster.TxtCh1ProdTemp.Text & ";" & dblProdForce & ";" & heatingIstCh1 & ";Motor Overload;")
                     End If
 
                     ' The motor is stopped at the gel point. Follow-up logs temperature only and
@@ -655,7 +656,7 @@ Module modMeasureLogic
                 setTempPt(frmMaster.ChartCh1, 1, dblProdTempCh1)
                 frmMaster.TxtCh1TestTime.Text = measureTimeCh1
 
-                If dblProdTempCh1 < 401 And heatingIstCh1 < 401 Then
+                If dblProdTempCh1 < 401 And heatingIstCh1 < 401 And intMeasureStateCh1 = 2 Then
                     writeTextToFile(strLogPath1 & "_Measure_Temp.csv", measureTimeCh1 & ";" & frmMaster.TxtCh1ProdTemp.Text & ";" & 0 & ";" & heatingIstCh1 & ";")
                 End If
 
@@ -973,7 +974,7 @@ Module modMeasureLogic
                     setForcePt(frmMaster.ChartCh2, 2, dblProdForce)
                     frmMaster.TxtCh2IdleTime.Text = measureTimeCh2
 
-                    If dblProdTempCh2 < 401 And heatingIstCh2 < 401 Then
+                    If dblProdTempCh2 < 401 And heatingIstCh2 < 401 And intMeasureStateCh2 = 1 Then
                         writeTextToFile(strLogPath2 & "_Calibrate_Temp.csv", measureTimeCh2 & ";" & dblProdTempCh2 & ";" & dblProdForce & ";" & heatingIstCh2)
                     End If
 
@@ -1032,7 +1033,7 @@ Module modMeasureLogic
                         setTempPt(frmMaster.ChartCh2, 2, dblProdTempCh2)
 
                         frmMaster.TxtCh2IdleTime.Text = measureTimeCh2
-                        writeTextToFile(strLogPath2 & "_Calibrate_Temp.csv", measureTimeCh2 & ";" & dblProdTempCh2 & ";" & dblProdForce & ";" & heatingIstCh2)
+                        If intMeasureStateCh2 = 2 Then writeTextToFile(strLogPath2 & "_Calibrate_Temp.csv", measureTimeCh2 & ";" & dblProdTempCh2 & ";" & dblProdForce & ";" & heatingIstCh2)
                     End If
                 End If
             ElseIf strMeasureStateCh2 = "OFF" And intMeasureStateCh2 = 2 And Not boolCalibrateWaite Then
@@ -1061,7 +1062,7 @@ Module modMeasureLogic
                     setForcePt(frmMaster.ChartCh2, 2, dblProdForce)
 
                     frmMaster.TxtCh2GelTime.Text = measureTimeCh2Gel
-                    If dblProdTempCh2 < 401 And heatingIstCh2 < 401 Then
+                    If dblProdTempCh2 < 401 And heatingIstCh2 < 401 And intMeasureStateCh2 = 2 Then
                         writeTextToFile(strLogPath2 & "_Calibrate_Temp.csv", measureTimeCh2 & ";" & dblProdTempCh2 & ";" & dblProdForce & ";" & heatingIstCh2 & ";")
                     End If
                     If dblProdTempCh2 <= 400 And dblProdTempCh2 > dblTmaxCh2 Then
@@ -1073,7 +1074,7 @@ Module modMeasureLogic
 
                     ' After the selected gel time, the current force becomes the calibrated gel
                     ' point. It is stored, and the waiting flag stops further channel 2 passes.
-                    If diffSecondsCh2Gel >= CLng(frmMaster.CmbToGelTimeMeas.SelectedItem.ToString) Then
+                    If diffSecondsCh2Gel >= CLng(frmMaster.CmbToGelTimeMeas.SelectedItem.ToString) And intMeasureStateCh2 = 2 Then
                         setGelPtLine(frmMaster.ChartCh2, 2, dblProdForce, frmMaster.TxtCh2GelTemp.Text)
                         writeTextToFile(strLogPath2 & "_Calibrate_Temp.csv", measureTimeCh2 & ";" & dblProdTempCh2 & ";" & dblProdForce & ";" & heatingIstCh2 & ";Gel-Pt.;")
                         intMeasureStateCh2 = 3

@@ -265,7 +265,9 @@ Public Class LogAndSettingsTests
         Using Peer.Device(DevicePort, 2)
             Dim frm As frmMaster = ShowMaster(FullIni.Replace("Measurement-Interval=5", "Measurement-Interval=1"),
                                               Sub(f)
-                                                  Using New WhenThen(Function() f.ChartCh1.Series(1).Points.Count >= 3, Sub() f.Close())
+                                                  ' The temperature point comes just before a DoEvents in the middle of a pass,
+                                                  ' so the close lands there, as a person's may.
+                                                  Using New WhenThen(Function() f.ChartCh1.Series(0).Points.Count >= 3, Sub() f.Close())
                                                       Click(f.BtnCh1StartTest)
                                                   End Using
                                               End Sub)
@@ -273,6 +275,7 @@ Public Class LogAndSettingsTests
             Assert.True(frm.IsDisposed)
             Assert.True(boolBreak)
             Assert.Contains("-----;-----", LogLines("_Measure.csv"))
+            Assert.Empty(IO.Directory.GetFiles(DataDir, "*_Temp.csv"))
         End Using
     End Sub
 
